@@ -846,23 +846,23 @@ Partial Public Class FormMain
         ' required. With a customer but no supplier, the supplier archive opens.
         If lastCustomer.id = 0 And lastCustomer.name = String.Empty Then
             If Not requiredCustomer And requiredSupplier Then
-                formCustomers.SelectedArchive = CustomerSupplier.Supplier
+                formCustomers.SelectedArchive = SUPPLIER
             Else
-                formCustomers.SelectedArchive = CustomerSupplier.Customer
+                formCustomers.SelectedArchive = CUSTOMER
             End If
         ElseIf lastSupplier.id = 0 And lastSupplier.name = String.Empty Then
-            formCustomers.SelectedArchive = CustomerSupplier.Supplier
+            formCustomers.SelectedArchive = SUPPLIER
         ElseIf lastCustomer.id > 0 Then
-            formCustomers.SelectedArchive = CustomerSupplier.Customer
+            formCustomers.SelectedArchive = CUSTOMER
             formCustomers.CurrentId = lastCustomer.id
         ElseIf lastCustomer.name <> String.Empty Then
-            formCustomers.SelectedArchive = CustomerSupplier.Customer
+            formCustomers.SelectedArchive = CUSTOMER
             formCustomers.TxbTemporaryItem.Text = lastCustomer.name
         ElseIf lastSupplier.id > 0 Then
-            formCustomers.SelectedArchive = CustomerSupplier.Supplier
+            formCustomers.SelectedArchive = SUPPLIER
             formCustomers.CurrentId = lastSupplier.id
         ElseIf lastSupplier.name <> String.Empty Then
-            formCustomers.SelectedArchive = CustomerSupplier.Supplier
+            formCustomers.SelectedArchive = SUPPLIER
             formCustomers.TxbTemporaryItem.Text = lastSupplier.name
         End If
 
@@ -894,7 +894,7 @@ Partial Public Class FormMain
             End If
 
             ' Set the current customer
-            If selectedArchive = CustomerSupplier.Customer Then
+            If selectedArchive = CUSTOMER Then
                 lastCustomer.id = selectedCustomer.id
                 lastCustomer.name = selectedCustomer.name
             Else

@@ -53,7 +53,7 @@ Partial Public Class FormMain
             For n As Integer = 0 To numScales - 1
                 indexSyncRecord(n) = 0
                 ' Every scale restarts from the first record of the flat range.
-                commandStatus(n) = Global.PC_Count.CommandStatus.syncDb
+                commandStatus(n) = SYNC_DATABASE
                 If n = 1 Then fDbSync.TlpScale2.Visible = True 'if dual scale, make visible scale 2 status
             Next
             ' Modal: returns only when the sync form closes; only then do all scales go back to
@@ -62,7 +62,7 @@ Partial Public Class FormMain
             fDbSync.Dispose()
 
             For n As Integer = 0 To numScales - 1
-                commandStatus(n) = Global.PC_Count.CommandStatus.idle
+                commandStatus(n) = GET_WEIGHT
             Next
         End If
     End Sub
@@ -239,6 +239,22 @@ Partial Public Class FormMain
         UpdateJobControls()
     End Sub
 
+    Private Sub LoadGeneralSettings()
+        agencyName = My.Settings.Agency
+        workstationName = My.Settings.Workstation
+        audioEnabled = My.Settings.AudioEnabled_Local
+        animationEnabled = My.Settings.AnimationsEnabled_Local
+        touchKeyboard = My.Settings.TouchEnabled
+        userEditAllow = My.Settings.UserEditAllow
+        pmuUpdateMode = My.Settings.PmuUpdateMode
+        manualTransactionEnabled = My.Settings.ManualTransactions
+        jobStorageMode = My.Settings.StorageMode
+        customDescriptionJob = My.Settings.CustomJobDescription
+        customDescriptionBatch = My.Settings.CustomBatchDescription
+        customDescriptionDdt = My.Settings.CustomDdtDescription
+        SetCustomDescriptions()
+    End Sub
+
     Private Sub SetCustomDescriptions()
         ' Designer texts are captured the first time through, so that clearing a custom
         ' description later restores them.
@@ -361,7 +377,7 @@ Partial Public Class FormMain
 
     Private Sub DataGridWeights_Paint(sender As Object, e As PaintEventArgs) Handles DataGridWeights.Paint
         ' The starting size is a twentieth of the grid width.
-        Dim f As New Font("Arial", DataGridWeights.Width / 20, FontStyle.Regular) '0.05 è 20 caratteri per riga
+        Dim f As New Font("Arial", CSng(DataGridWeights.Width / 20), FontStyle.Regular) '0.05 è 20 caratteri per riga
         Dim fontHeight As Single = e.Graphics.MeasureString("0", f).Height
         Dim fontWidth As Single = e.Graphics.MeasureString("0", f).Width
         ' Shrinks until 50 zeros fit in the grid width, but stops once the measured height is 10
@@ -530,7 +546,7 @@ Partial Public Class FormMain
         ' Shown only with an open job. With jobStorageMode 2 it is always shown; otherwise only
         ' while the current storage differs from the job's.
         If Not lastOrder = String.Empty AndAlso (jobStorageMode = 2 Or currentStorage <> jobStorageMode) Then
-            If currentStorage = Storage.Load Then
+            If currentStorage = STORAGE_MODE.LOAD Then
                 LblStorageMode.Text = GlobalMessages.Translate("CARICO") & Chr(32) & GlobalMessages.Translate("MERCE")
                 PnlStorageMode.BackColor = Color.FromArgb(100, 159, 133)
             Else
@@ -637,6 +653,201 @@ Partial Public Class FormMain
         ElseIf sender Is PnlButton8 Then
             ShowSettings()
         End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Opens FormSettings filled from My.Settings. On OK the controls are written back, saved and
+    ''' applied to the running program. After the office database sync (NeedDBUpdate) the data is
+    ''' reloaded and the archives are sent to the scales, whatever the dialog returned.
+    ''' </summary>
+    Private Sub ShowSettings()
+        Dim frmSettings As New FormSettings
+        ' The three port lists must be equal, because FormSettings compares their indexes to keep
+        ' one port per device. Saved ports that are missing now stay selectable.
+        Dim ports As New List(Of String)(IO.Ports.SerialPort.GetPortNames())
+        For Each p As String In {My.Settings.ScaleConnectionName_1(0), My.Settings.ScaleConnectionName_2(0), My.Settings.RemoteControlsPort}
+            If Not ports.Contains(p) Then ports.Add(p)
+        Next
+        ports.Sort()
+        ' Entry 0 is the system default, saved as "<predefinita>", which matches no installed
+        ' printer, so the readers fall back to the default printer.
+        Dim printers As New List(Of String) From {GlobalMessages.Translate("<predefinita>")}
+        For Each p As String In Printing.PrinterSettings.InstalledPrinters
+            printers.Add(p)
+        Next
+
+        With frmSettings
+            ' General: Boolean settings use index 0 for False and 1 for True
+            .TxbAgency.Text = My.Settings.Agency
+            .TxbWorkstation.Text = My.Settings.Workstation
+            .CmbLanguage.SelectedIndex = My.Settings.Language
+            .CmbTouchEnabled.SelectedIndex = If(My.Settings.TouchEnabled, 1, 0)
+            .CmbAudioEffects.SelectedIndex = If(My.Settings.AudioEnabled_Local, 1, 0)
+            .CmbDarkColor.SelectedIndex = If(My.Settings.DarkColors_Local, 1, 0)
+            .ChbUserEditAllow.Checked = My.Settings.UserEditAllow
+            .CmbPmuUpdateMode.SelectedIndex = My.Settings.PmuUpdateMode
+            .TxbCustomJob.Text = My.Settings.CustomJobDescription
+            .TxbCustomBatch.Text = My.Settings.CustomBatchDescription
+            .TxbCustomDdt.Text = My.Settings.CustomDdtDescription
+            .ChbManualWeighs.Checked = My.Settings.ManualTransactions
+            .CmbStorageMode.SelectedIndex = My.Settings.StorageMode
+
+            ' Scales: item 0 of ScaleConnectionName is the serial port, item 1 the network address
+            .NumScales.Value = My.Settings.NumScales
+            .NumPlatforms.Value = My.Settings.NumPlatforms
+            .CmbRemoteTransaction.SelectedIndex = My.Settings.RemoteTransactionMode
+            .CmbInvertWeight.SelectedIndex = If(My.Settings.InvertWeightInRemoteStoring, 1, 0)
+            .CmbScalePort1.Items.Clear()
+            .CmbScalePort1.Items.AddRange(ports.ToArray)
+            .CmbScalePort2.Items.Clear()
+            .CmbScalePort2.Items.AddRange(ports.ToArray)
+            .CmbRemoteControlsPort.Items.Clear()
+            .CmbRemoteControlsPort.Items.AddRange(ports.ToArray)
+            .TxbScaleName1.Text = My.Settings.ScaleName_1
+            .NumScaleMinimum1.Value = My.Settings.ScaleMinWeight_1
+            .CmbScaleConnection1.SelectedIndex = My.Settings.ScaleConnectionMode_1
+            .CmbScalePort1.SelectedIndex = ports.IndexOf(My.Settings.ScaleConnectionName_1(0))
+            .TxbScaleAddress1.Text = My.Settings.ScaleConnectionName_1(1)
+            .CmbScaleUm1.SelectedIndex = My.Settings.ScaleUm_1
+            .CmbModel1.SelectedIndex = My.Settings.ScaleModel_1
+            .TxbScaleName2.Text = My.Settings.ScaleName_2
+            .NumScaleMinimum2.Value = My.Settings.ScaleMinWeight_2
+            .CmbScaleConnection2.SelectedIndex = My.Settings.ScaleConnectionMode_2
+            .CmbScalePort2.SelectedIndex = ports.IndexOf(My.Settings.ScaleConnectionName_2(0))
+            .TxbScaleAddress2.Text = My.Settings.ScaleConnectionName_2(1)
+            .CmbScaleUm2.SelectedIndex = My.Settings.ScaleUm_2
+            .CmbModel2.SelectedIndex = My.Settings.ScaleModel_2
+            .CmbRemoteControlsPort.SelectedIndex = ports.IndexOf(My.Settings.RemoteControlsPort)
+            .CmbRemoteControlsMode.SelectedIndex = My.Settings.RemoteControlsAutoMode
+
+            ' Printers
+            .CmbPrinterReport.Items.Clear()
+            .CmbPrinterReport.Items.AddRange(printers.ToArray)
+            .CmbPrinterReport.SelectedIndex = Math.Max(0, printers.IndexOf(My.Settings.PrinterReport))
+            .CmbPrinterTicket.Items.Clear()
+            .CmbPrinterTicket.Items.AddRange(printers.ToArray)
+            .CmbPrinterTicket.SelectedIndex = Math.Max(0, printers.IndexOf(My.Settings.PrinterLabel))
+            .ChbPrinterDirect.Checked = My.Settings.PrinterDirectMode
+            .TxbPrintFormatsPath.Text = My.Settings.PrinterFormatsPath
+            .NumPrinterCopies.Value = My.Settings.PrinterNumCopies
+            .CmbPrinterRequestCopies.SelectedIndex = If(My.Settings.PrinterRequestCopies, 1, 0)
+            .ChbPrintImages.Checked = My.Settings.PrintImages
+
+            ' Database
+            .ChbRemoteDatabaseEnabled.Checked = My.Settings.RemoteDatabaseEnabled
+            .CmbRemoteDatabaseServer.Text = My.Settings.RemoteDatabaseServer
+            .TxbRemoteDatabaseName.Text = My.Settings.RemoteDatabaseName
+            .TxbRemoteDatabaseUser.Text = My.Settings.RemoteDatabaseUser
+            .TxbRemoteDatabasePassword.Text = My.Settings.RemoteDatabasePassword
+            .ChbRequiredProduct.Checked = My.Settings.RequiredProduct
+            .ChbRequiredCustomer.Checked = My.Settings.RequiredCustomer
+            .ChbRequiredSupplier.Checked = My.Settings.RequiredSupplier
+            .ChbRequiredPackage.Checked = My.Settings.RequiredPackage
+            .ChbRequiredBatch.Checked = My.Settings.RequiredBatch
+            .ChbRequiredDdt.Checked = My.Settings.RequiredDdt
+            .ChbRequiredNotes.Checked = My.Settings.RequiredNote
+        End With
+
+        UtilityFunctions.OpenDialogBackground(frmSettings, Size, Location)
+
+        If frmSettings.DialogResult = Windows.Forms.DialogResult.OK Then
+            Dim languageChanged As Boolean = frmSettings.CmbLanguage.SelectedIndex <> My.Settings.Language
+
+            With frmSettings
+                My.Settings.Agency = .TxbAgency.Text
+                My.Settings.Workstation = .TxbWorkstation.Text
+                My.Settings.Language = .CmbLanguage.SelectedIndex
+                My.Settings.TouchEnabled = .CmbTouchEnabled.SelectedIndex = 1
+                My.Settings.AudioEnabled_Local = .CmbAudioEffects.SelectedIndex = 1
+                My.Settings.DarkColors_Local = .CmbDarkColor.SelectedIndex = 1
+                My.Settings.UserEditAllow = .ChbUserEditAllow.Checked
+                My.Settings.PmuUpdateMode = .CmbPmuUpdateMode.SelectedIndex
+                My.Settings.CustomJobDescription = .TxbCustomJob.Text
+                My.Settings.CustomBatchDescription = .TxbCustomBatch.Text
+                My.Settings.CustomDdtDescription = .TxbCustomDdt.Text
+                My.Settings.ManualTransactions = .ChbManualWeighs.Checked
+                My.Settings.StorageMode = .CmbStorageMode.SelectedIndex
+
+                My.Settings.NumScales = CInt(.NumScales.Value)
+                My.Settings.NumPlatforms = CInt(.NumPlatforms.Value)
+                My.Settings.RemoteTransactionMode = .CmbRemoteTransaction.SelectedIndex
+                My.Settings.InvertWeightInRemoteStoring = .CmbInvertWeight.SelectedIndex = 1
+                My.Settings.ScaleName_1 = .TxbScaleName1.Text
+                My.Settings.ScaleMinWeight_1 = .NumScaleMinimum1.Value
+                My.Settings.ScaleConnectionMode_1 = .CmbScaleConnection1.SelectedIndex
+                My.Settings.ScaleConnectionName_1(0) = .CmbScalePort1.Text
+                My.Settings.ScaleConnectionName_1(1) = .TxbScaleAddress1.Text
+                My.Settings.ScaleUm_1 = .CmbScaleUm1.SelectedIndex
+                My.Settings.ScaleModel_1 = .CmbModel1.SelectedIndex
+                My.Settings.ScaleName_2 = .TxbScaleName2.Text
+                My.Settings.ScaleMinWeight_2 = .NumScaleMinimum2.Value
+                My.Settings.ScaleConnectionMode_2 = .CmbScaleConnection2.SelectedIndex
+                My.Settings.ScaleConnectionName_2(0) = .CmbScalePort2.Text
+                My.Settings.ScaleConnectionName_2(1) = .TxbScaleAddress2.Text
+                My.Settings.ScaleUm_2 = .CmbScaleUm2.SelectedIndex
+                My.Settings.ScaleModel_2 = .CmbModel2.SelectedIndex
+                My.Settings.RemoteControlsPort = .CmbRemoteControlsPort.Text
+                My.Settings.RemoteControlsAutoMode = .CmbRemoteControlsMode.SelectedIndex
+
+                My.Settings.PrinterReport = If(.CmbPrinterReport.SelectedIndex > 0, .CmbPrinterReport.Text, "<predefinita>")
+                My.Settings.PrinterLabel = If(.CmbPrinterTicket.SelectedIndex > 0, .CmbPrinterTicket.Text, "<predefinita>")
+                My.Settings.PrinterDirectMode = .ChbPrinterDirect.Checked
+                My.Settings.PrinterFormatsPath = .TxbPrintFormatsPath.Text
+                My.Settings.PrinterNumCopies = CInt(.NumPrinterCopies.Value)
+                My.Settings.PrinterRequestCopies = .CmbPrinterRequestCopies.SelectedIndex = 1
+                My.Settings.PrintImages = .ChbPrintImages.Checked
+
+                My.Settings.RemoteDatabaseEnabled = .ChbRemoteDatabaseEnabled.Checked
+                My.Settings.RemoteDatabaseServer = .CmbRemoteDatabaseServer.Text
+                My.Settings.RemoteDatabaseName = .TxbRemoteDatabaseName.Text
+                My.Settings.RemoteDatabaseUser = .TxbRemoteDatabaseUser.Text
+                My.Settings.RemoteDatabasePassword = .TxbRemoteDatabasePassword.Text
+                My.Settings.RequiredProduct = .ChbRequiredProduct.Checked
+                My.Settings.RequiredCustomer = .ChbRequiredCustomer.Checked
+                My.Settings.RequiredSupplier = .ChbRequiredSupplier.Checked
+                My.Settings.RequiredPackage = .ChbRequiredPackage.Checked
+                My.Settings.RequiredBatch = .ChbRequiredBatch.Checked
+                My.Settings.RequiredDdt = .ChbRequiredDdt.Checked
+                My.Settings.RequiredNote = .ChbRequiredNotes.Checked
+            End With
+            ' StartConnection reads the selected scale from here; it must exist with the new count.
+            My.Settings.InputScaleSelected_Local = If(currentScale < My.Settings.NumScales, currentScale, 0)
+            My.Settings.Save()
+
+            ' Apply to the running program
+            LoadGeneralSettings()
+            SetRequiredFields()
+            UpdateJobControls()
+            ' FormSettings already switched the theme live; this covers a switch it could not show.
+            If DarkColors <> My.Settings.DarkColors_Local Then DarkColors = My.Settings.DarkColors_Local
+            StopConnection()
+            StartConnection()
+            UpdateScaleControls()
+            StartRemoteControls()
+            ' The labels read Logo.png beside the program once and keep it in printerLogo.
+            If frmSettings.LabelLogo IsNot Nothing Then
+                Try
+                    frmSettings.LabelLogo.Save(ApplicationDirectory(FOLDERS.MAIN) & "\Logo.png", Imaging.ImageFormat.Png)
+                    printerLogo = frmSettings.LabelLogo
+                Catch ex As Exception
+                    WriteLog(ex)
+                End Try
+            End If
+            InitializePrinter()
+            ShowMessage(GlobalMessages.Translate("Impostazioni salvate correttamente..."))
+
+            ' The dictionary and the culture are set once at startup (SetDictionary), so a new
+            ' language needs a restart.
+            If languageChanged AndAlso MsgBox(GlobalMessages.Translate("Per rendere effettiva la modifica della lingua è necessario riavviare l'applicazione .    " & vbNewLine & vbNewLine & "Riavviare l'applicazione adesso ?"), MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+                Application.Restart()
+                Return
+            End If
+        End If
+
+        ' The agency filter may have changed, and the sync tool may have changed the archives.
+        If frmSettings.DialogResult = Windows.Forms.DialogResult.OK OrElse frmSettings.NeedDBUpdate Then FillTransactions()
+        If frmSettings.NeedDBUpdate Then SynchronizeDatabase()
 
     End Sub
 

@@ -150,11 +150,11 @@ Partial Public Class FormMain
             If Not measureUnit < 0 And Not umNet = measureUnit Then
                 umNet = measureUnit
                 Select Case measureUnit
-                    Case UnitMeasure.Grams
+                    Case UM.GR
                         PicUnitMeasure.Image = My.Resources.Blue_GR
-                    Case UnitMeasure.Kilograms
+                    Case UM.KG
                         PicUnitMeasure.Image = My.Resources.Blue_KG
-                    Case UnitMeasure.Pieces
+                    Case UM.PCS
                         PicUnitMeasure.Image = My.Resources.Blue_PCS
                 End Select
             End If
@@ -236,11 +236,11 @@ Partial Public Class FormMain
             'aggiorna unita di misura
             If Not measureUnit < 0 Then
                 Select Case measureUnit
-                    Case UnitMeasure.Grams
+                    Case UM.GR
                         LblUmNet.Text = " g"
-                    Case UnitMeasure.Kilograms
+                    Case UM.KG
                         LblUmNet.Text = "kg"
-                    Case UnitMeasure.Pieces
+                    Case UM.PCS
                         LblUmNet.Text = "PCS"
                 End Select
             End If
@@ -250,11 +250,11 @@ Partial Public Class FormMain
 
             If Not measureUnit < 0 Then
                 Select Case measureUnit
-                    Case UnitMeasure.Grams
+                    Case UM.GR
                         LblUmTare.Text = " g"
-                    Case UnitMeasure.Kilograms
+                    Case UM.KG
                         LblUmTare.Text = "kg"
-                    Case UnitMeasure.Pieces
+                    Case UM.PCS
                         LblUmTare.Text = "PCS"
                 End Select
             End If
@@ -263,11 +263,11 @@ Partial Public Class FormMain
             'aggiorna unita di misura
             If Not measureUnit < 0 Then
                 Select Case measureUnit
-                    Case UnitMeasure.Grams
+                    Case UM.GR
                         LblUmPmu.Text = " g"
-                    Case UnitMeasure.Kilograms
+                    Case UM.KG
                         LblUmPmu.Text = "kg"
-                    Case UnitMeasure.Pieces
+                    Case UM.PCS
                         LblUmPmu.Text = "PCS"
                 End Select
             End If

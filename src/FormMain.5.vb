@@ -22,10 +22,10 @@ Partial Public Class FormMain
             ' Device_DataReceived sets ComunicationOpened on every reply, so Opened here means a
             ' reply arrived since the last tick. It becomes Working again and the miss counter is
             ' cleared.
-            If connectionStatus(i) = ComunicationStatus.ComunicationOpened Then
-                connectionStatus(i) = ComunicationStatus.ComunicationWorking
+            If connectionStatus(i) = GETTING Then
+                connectionStatus(i) = CONNECTED
                 timeOutCount(i) = 0
-            ElseIf connectionStatus(i) = ComunicationStatus.ComunicationWorking Then
+            ElseIf connectionStatus(i) = CONNECTED Then
 
                 ' Working means no reply since the last tick, so the scale is polled again and the
                 ' miss is counted.
@@ -50,7 +50,7 @@ Partial Public Class FormMain
                         ' and is cleared only by a reply.
                         If timeOutCount(i) > 6 Then
                             storeWeightStatus = 2
-                            commandStatus(i) = ComunicationType.ComunicationNone
+                            commandStatus(i) = GET_WEIGHT
                         Else
                             timeOutCount(i) += 1
                         End If
@@ -101,13 +101,13 @@ Partial Public Class FormMain
         ' On serial, both scales use 9600 baud, 8 data bits, no parity, one stop bit and no
         ' handshake; on the network they use port 2101.
         If scale = 0 Then
-            If connectionMode(0) = ConnectionType.SerialConnection Then
+            If connectionMode(0) = SERIAL Then
                 serialPort1.Connect(connectionName(0), 9600, Parity.None, 8, StopBits.One, Handshake.None, 1000)
             Else
                 networkPort1.Connect(connectionName(0), 2101, -1)
             End If
         Else
-            If connectionMode(1) = ConnectionType.SerialConnection Then
+            If connectionMode(1) = SERIAL Then
                 serialPort2.Connect(connectionName(1), 9600, Parity.None, 8, StopBits.One, Handshake.None, 1000)
             Else
                 networkPort2.Connect(connectionName(1), 2101, -1)
@@ -123,39 +123,39 @@ Partial Public Class FormMain
 
         Select Case commandStatus(scale)
 
-            Case ComunicationType.DisplayZero
+            Case SET_ZERO
 
                 command = CMD_ZERO
 
-            Case ComunicationType.DisplayTare
+            Case SET_TARE
 
                 command = CMD_TARE
 
-            Case ComunicationType.DisplayPmu
+            Case SET_PMU
 
                 command = CMD_PMU
 
-            Case ComunicationType.ComunicationSampleInit
+            Case INIT_SAMPLE
 
                 command = CMD_SAMPLE_INIT
 
-            Case ComunicationType.ComunicationSampleStatus, ComunicationType.ComunicationSampleWait
+            Case GET_SAMPLE, WAIT_SAMPLE
 
                 command = CMD_SAMPLE_UPDATE
 
-            Case ComunicationType.DisplaySampleEnd
+            Case SET_SAMPLE
 
                 command = CMD_SAMPLE_CONFIRM
 
-            Case ComunicationType.ComunicationSampleRead
+            Case END_SAMPLE
 
                 command = CMD_SAMPLE_STATUS
 
-            Case ComunicationType.ComunicationSampleEnd
+            Case EXIT_SAMPLE
 
                 command = CMD_SAMPLE_CLOSE
 
-            Case ComunicationType.ComunicationSelectPlatform
+            Case SET_SCALE
 
                 ' Platforms cycle 1, 2, 3, 5, 1. 3 + 1 becomes 5, so 4 is skipped, and 5 + 1 wraps
                 ' to 1. A current platform of 0 gives 1.
@@ -170,15 +170,15 @@ Partial Public Class FormMain
 
                 command = CMD_SCALE.Replace("X", nextPlatform.ToString)
 
-            Case ComunicationType.ComunicationTransaction
+            Case SET_WEIGHT
 
                 command = CMD_STORE_WEIGHT
 
-            Case ComunicationType.ComunicationLastTransaction
+            Case GET_LAST_WEIGHT
 
                 command = CMD_LAST_WEIGHT
 
-            Case ComunicationType.ComunicationSyncronize
+            Case SYNC_DATABASE
 
                 command = GetSyncCommand(scale)
 
@@ -186,15 +186,15 @@ Partial Public Class FormMain
 
         ' This relies on the order of the ComunicationStatus values: Working and every value above
         ' it may write.
-        If connectionStatus(scale) >= ComunicationStatus.ComunicationWorking Then
+        If connectionStatus(scale) >= CONNECTED Then
             If scale = 0 Then
-                If connectionMode(0) = ConnectionType.SerialConnection Then
+                If connectionMode(0) = SERIAL Then
                     serialPort1.Write(command)
                 Else
                     networkPort1.Write(command)
                 End If
             Else
-                If connectionMode(1) = ConnectionType.SerialConnection Then
+                If connectionMode(1) = SERIAL Then
                     serialPort2.Write(command)
                 Else
                     networkPort2.Write(command)
@@ -229,12 +229,12 @@ Partial Public Class FormMain
 
         ' Any reply, even a NAK or an unparsed frame, counts as life; CheckConnection turns this
         ' into Working and clears the miss counter.
-        connectionStatus(scale) = ComunicationStatus.ComunicationOpened
+        connectionStatus(scale) = GETTING
 
         ' ACK is tested before NAK, so data holding both is taken as ACK.
         If data.Contains(ACK) Then
 
-            If commandStatus(scale) = ComunicationType.ComunicationSyncronize Then
+            If commandStatus(scale) = SYNC_DATABASE Then
 
                 indexSyncRecord(scale) += 1
                 ShowMessage(Translate("Sincronizzazione archivi in corso..."), False, 3000, False)
@@ -247,15 +247,15 @@ Partial Public Class FormMain
                     Dim strMessage As String = Translate("Operazione completata...")
 
                     Select Case commandStatus(scale)
-                        Case ComunicationType.DisplayZero
+                        Case SET_ZERO
                             strMessage = Translate("Azzeramento eseguito...")
-                        Case ComunicationType.DisplayTare
+                        Case SET_TARE
                             strMessage = Translate("Azzeramento tara eseguito...")
-                        Case ComunicationType.DisplayPmu
+                        Case SET_PMU
                             strMessage = Translate("Peso medio unitario aggiornato...")
-                        Case ComunicationType.ComunicationSelectPlatform
+                        Case SET_SCALE
                             strMessage = Translate("Piattaforma") & " " & Translate("selezionata") & "..."
-                        Case ComunicationType.ComunicationTransaction
+                        Case SET_WEIGHT
                             strMessage = Translate("Memorizzazione pesata in corso...")
                             newComunicationStatus = 6
                     End Select
@@ -272,7 +272,7 @@ Partial Public Class FormMain
 
         ElseIf data.Contains(NAK) Then
 
-            If commandStatus(scale) = ComunicationType.ComunicationSyncronize Then
+            If commandStatus(scale) = SYNC_DATABASE Then
 
                 ShowMessage(Translate("Problemi nella sincronizzazione degli archivi..."), True, 3000, True)
 
@@ -284,15 +284,15 @@ Partial Public Class FormMain
                     Dim strMessage As String = Translate("Operazione impossibile...")
 
                     Select Case commandStatus(scale)
-                        Case ComunicationType.DisplayZero
+                        Case SET_ZERO
                             strMessage = Translate("Azzeramento impossibile...")
-                        Case ComunicationType.DisplayTare
+                        Case SET_TARE
                             strMessage = Translate("Azzeramento tara impossibile...")
-                        Case ComunicationType.DisplayPmu
+                        Case SET_PMU
                             strMessage = Translate("Impossibile aggiornare il P.M.U...")
-                        Case ComunicationType.ComunicationSelectPlatform
+                        Case SET_SCALE
                             strMessage = Translate("Impossibile selezionare la piattaforma...")
-                        Case ComunicationType.ComunicationTransaction
+                        Case SET_WEIGHT
                             strMessage = Translate("Impossibile memorizzare la pesata...")
                             storeWeightStatus = 2
                     End Select
@@ -305,7 +305,7 @@ Partial Public Class FormMain
 
             End If
 
-        ElseIf commandStatus(scale) >= ComunicationType.ComunicationSampleInit Then
+        ElseIf commandStatus(scale) >= INIT_SAMPLE Then
 
             ' This branch relies on every sampling state being at or above ComunicationSampleInit.
             ' The status letter is read at fixed offset 7, which Length > 7 guarantees.
@@ -325,9 +325,9 @@ Partial Public Class FormMain
                 End Select
 
                 Select Case commandStatus(scale)
-                    Case ComunicationType.ComunicationSampleInit
-                        If scaleSampleStatus = 2 Then commandStatus(scale) = ComunicationType.ComunicationSampleStatus
-                    Case ComunicationType.ComunicationSampleStatus, ComunicationType.ComunicationSampleWait
+                    Case INIT_SAMPLE
+                        If scaleSampleStatus = 2 Then commandStatus(scale) = GET_SAMPLE
+                    Case GET_SAMPLE, WAIT_SAMPLE
                         If scaleSampleStatus = 0 Then
                             commandStatus(scale) = 0
                         ElseIf scaleSampleStatus = 1 Then
@@ -335,15 +335,15 @@ Partial Public Class FormMain
                         Else
                             commandStatus(scale) = WAIT_SAMPLE
                         End If
-                    Case ComunicationType.DisplaySampleEnd
+                    Case SET_SAMPLE
                         If scaleSampleStatus <> 2 Then commandStatus(scale) = END_SAMPLE
-                    Case ComunicationType.ComunicationSampleRead
+                    Case END_SAMPLE
                         If scaleSampleStatus = 0 Or scaleSampleStatus = 3 Then
                             commandStatus(scale) = 0
                         ElseIf scaleSampleStatus = 2 Then
-                            commandStatus(scale) = ComunicationType.ComunicationSampleStatus
+                            commandStatus(scale) = GET_SAMPLE
                         End If
-                    Case ComunicationType.ComunicationSampleEnd
+                    Case EXIT_SAMPLE
                         If scaleSampleStatus = 0 Or scaleSampleStatus = 3 Then commandStatus(scale) = 0
                 End Select
 
@@ -361,7 +361,7 @@ Partial Public Class FormMain
                     Dim strTare As String = data.Substring(17, 7).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
                     Dim strPmu As String
                     Dim strPieces As String
-                    If scaleModel(scale) = ScaleType.C20 Then
+                    If scaleModel(scale) = MODEL.LA Then
                         strPmu = data.Substring(24, 9).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
                         strPieces = data.Substring(33, 10).Replace(" ", String.Empty)
                     Else
@@ -380,12 +380,12 @@ Partial Public Class FormMain
             ' Length-3, computed over index 1 through Length-5. serialPort1's Checksum is used for
             ' both scales and both link types. Example: a 60-character frame is checked over
             ' indices 1 to 55 against the characters at 57 and 58.
-            If commandStatus(scale) = ComunicationType.ComunicationLastTransaction Then
+            If commandStatus(scale) = GET_LAST_WEIGHT Then
 
                 Dim progressive As String = data.Substring(43, 6)
                 If IsNumeric(progressive) Then
 
-                    commandStatus(scale) = ComunicationType.ComunicationNone
+                    commandStatus(scale) = GET_WEIGHT
 
                     lastFiscal(scale) = 0
                     lastProgressive(scale) = 0
@@ -431,7 +431,7 @@ Partial Public Class FormMain
                 Dim strTare As String = data.Substring(11, 7).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
                 Dim strPmu As String
                 Dim strPieces As String
-                If scaleModel(scale) = ScaleType.C20 Then
+                If scaleModel(scale) = MODEL.LA Then
                     strPmu = data.Substring(18, 9).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
                     strPieces = data.Substring(27, 10).Replace(" ", String.Empty)
                 Else
@@ -441,7 +441,7 @@ Partial Public Class FormMain
 
                 ' Display and target bar are refreshed only while commandStatus is
                 ' ComunicationNone.
-                If commandStatus(scale) = ComunicationType.ComunicationNone Then
+                If commandStatus(scale) = GET_WEIGHT Then
 
                     SetDisplayValues(status, strNet, strTare, strPmu, strPieces)
                     SetTargetStatus()
@@ -462,7 +462,7 @@ Partial Public Class FormMain
                             If currentProgressive > 0 And lastProgressive(scale) > 0 Then
                                 storedProgressive(scale) = 0
                                 remoteStoring = True
-                                commandStatus(scale) = ComunicationType.ComunicationLastTransaction
+                                commandStatus(scale) = GET_LAST_WEIGHT
                             End If
                             lastProgressive(scale) = currentProgressive
                         End If
@@ -536,7 +536,7 @@ Partial Public Class FormMain
             Else
                 BtnZero.Text = Translate("PESO")
             End If
-            WriteValue(strPieces, TlpNet, ScaleMeasureType.NumberOfPieces)
+            WriteValue(strPieces, TlpNet, UM.PCS)
             TlpSmallNet.Visible = True
         Else
             BtnZero.Text = Translate("ZERO")
@@ -574,7 +574,7 @@ Partial Public Class FormMain
 
         ' The warning appears only when the current scale's status falls to a lower value from
         ' above ComunicationDisabled, which relies on the enum order.
-        If scale = currentScale AndAlso connectionStatus(scale) > ComunicationStatus.ComunicationDisabled And connectionStatus(scale) > connection Then
+        If scale = currentScale AndAlso connectionStatus(scale) > DISCONNECTED And connectionStatus(scale) > connection Then
             ShowMessage(Translate("Comunicazione assente..."), True, 3000, False)
         End If
 
@@ -614,7 +614,7 @@ Partial Public Class FormMain
         If lastPackage.target > 0 Then
 
             Dim tmpNet As Decimal = 0
-            Dim tmpStatus As Integer = ToleranceStatusType.ToleranceVoid
+            Dim tmpStatus As Integer = TOLER_STATUS.VALID
             LblTarget.Text = lastPackage.target.ToString
 
             If lastPackage.targetMode = 2 Then
@@ -671,7 +671,7 @@ Partial Public Class FormMain
 
             Else
 
-                tmpStatus = ToleranceStatusType.ToleranceMinimumError
+                tmpStatus = TOLER_STATUS.UNDER
                 SetLedColor(currentScale, 1)
 
             End If
@@ -679,7 +679,7 @@ Partial Public Class FormMain
             ' While a target is active, only the current scale's lamps may be lit.
             For i As Integer = 0 To 1
                 If i <> currentScale Then
-                    SetLedColor(i, ScaleModeType.ModeOff)
+                    SetLedColor(i, LED_OFF)
                 End If
             Next
 
@@ -689,7 +689,7 @@ Partial Public Class FormMain
             ' changes only when a frame calls this method.
             If lastPackage.maxTolerance > 0 And tmpNet > lastPackage.maxTolerance Then
 
-                tmpStatus = ToleranceStatusType.ToleranceMaximumError
+                tmpStatus = TOLER_STATUS.OVER
 
                 If Now > targetPreviousTime.AddMilliseconds(400) Then
                     If Now > targetPreviousTime.AddMilliseconds(1600) Then
@@ -708,11 +708,11 @@ Partial Public Class FormMain
 
         ElseIf TlpTarget.Visible Then
 
-            SetLedColor(0, ScaleModeType.ModeOff)
-            SetLedColor(1, ScaleModeType.ModeOff)
+            SetLedColor(0, LED_OFF)
+            SetLedColor(1, LED_OFF)
 
             TlpTarget.Visible = False
-            lastPackage.tolerStatus = ToleranceStatusType.ToleranceVoid
+            lastPackage.tolerStatus = TOLER_STATUS.VALID
 
         End If
 
@@ -720,8 +720,8 @@ Partial Public Class FormMain
 
     Private Sub StartRemoteControls()
 
-        SetLedColor(0, ScaleModeType.ModeOff)
-        SetLedColor(1, ScaleModeType.ModeOff)
+        SetLedColor(0, LED_OFF)
+        SetLedColor(1, LED_OFF)
 
         remoteControlsPort = My.Settings.RemoteControlsPort
         remoteControlsEnabled(0) = My.Settings.RemoteControlsEnabled_1
@@ -747,7 +747,7 @@ Partial Public Class FormMain
         ' below half the length.
         If scale = 1 Then startIndex += remoteOutputsStatus.Length / 2
 
-        For i As Integer = 0 To ScaleModeType.ModeBlinking
+        For i As Integer = 0 To LED_LAST
 
             If i <> ledColor Then
                 remoteOutputsStatus(i + startIndex) = 0
@@ -757,7 +757,7 @@ Partial Public Class FormMain
 
         Next
         ' Blinking also lights the ModeGreen output of the same scale.
-        If remoteOutputsStatus(ScaleModeType.ModeBlinking + startIndex) = 1 Then remoteOutputsStatus(ScaleModeType.ModeGreen + startIndex) = 1
+        If remoteOutputsStatus(LED_YELLOW + startIndex) = 1 Then remoteOutputsStatus(LED_GREEN + startIndex) = 1
 
     End Sub
 

@@ -7,22 +7,6 @@ Imports System.Drawing.Printing
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
-    'simboli scalas
-    Private ReadOnly scaleUm() As Integer '0 = grammi, 1 = kg
-    'stato scala
-    'remote controlls
-    Dim remoteInputsStatus() As Integer 'stato ingressi telecomando
-    Dim remoteControlsComunication As Integer 'tempo tra le comunicazioni
-    'BARCODE
-    'PRINTER
-    Dim printerDirectMode As Boolean
-    Dim printerFormatsDirectory As String
-    Dim printFormatFile As String 'se in modalità Direct
-    Dim temporaryFormatFile As String 'memory file per formato stamp attivo
-    Dim printerNumCopies As Integer
-    Dim printerRequestCopies As Boolean
-    Dim printerLogo As Image
-    Dim printImages As Boolean
 
     Private Sub EvaluateRemoteControls(ByVal buffer As String)
         remoteControlsComunication = 3
@@ -278,7 +262,7 @@ Partial Public Class FormMain
         printerNumCopies = My.Settings.PrinterNumCopies
         printerRequestCopies = My.Settings.PrinterRequestCopies
         printImages = My.Settings.PrintImages
-        Dim appPath As String = ApplicationDirectory(ApplicationFolders.ProgramDirectory)
+        Dim appPath As String = ApplicationDirectory(FOLDERS.MAIN)
         Dim labelFormats As String = My.Settings.PrinterFormatsPath
         If labelFormats = String.Empty Then
             ' The default path is written back into the settings so later reads see it.
@@ -396,9 +380,9 @@ Partial Public Class FormMain
         ' The logo is loaded once and kept in printerLogo for later labels. A file that fails to
         ' load falls back to the built-in logo and is logged.
         If printerLogo Is Nothing Then
-            If My.Computer.FileSystem.FileExists(ApplicationDirectory(ApplicationFolders.MainDirectory) & "\Logo.png") Then
+            If My.Computer.FileSystem.FileExists(ApplicationDirectory(FOLDERS.MAIN) & "\Logo.png") Then
                 Try
-                    Dim sr As New StreamReader(ApplicationDirectory(ApplicationFolders.MainDirectory) & "\Logo.png")
+                    Dim sr As New StreamReader(ApplicationDirectory(FOLDERS.MAIN) & "\Logo.png")
                     printerLogo = New Bitmap(sr.BaseStream)
                     sr.Dispose()
                 Catch ex As Exception
@@ -590,7 +574,7 @@ Partial Public Class FormMain
     Private Sub PrintWindows(ByVal byteToPrint() As Byte)
         ' Every print overwrites the same Temporary.rtf, and the Default folder must already
         ' exist.
-        Dim temporaryFile As String = ApplicationDirectory(ApplicationFolders.ProgramDirectory) & "\Default\Temporary.rtf"
+        Dim temporaryFile As String = ApplicationDirectory(FOLDERS.MAIN) & "\Default\Temporary.rtf"
         My.Computer.FileSystem.WriteAllBytes(temporaryFile, byteToPrint, False)
         Try
             For intCopies As Integer = 1 To printerNumCopies

@@ -84,10 +84,10 @@ Partial Public Class FormMain
                 wert = record("idScale")
                 If wert IsNot Nothing AndAlso IsNumeric(wert) Then
                     Select Case scaleUm(CInt(wert))
-                        Case BilanciaUM.gr
+                        Case UM.GR
                             weightUm = "g"
                             weightFactor = 1000
-                        Case BilanciaUM.kg
+                        Case UM.KG
                             weightUm = "kg"
                     End Select
                 End If
@@ -157,12 +157,12 @@ Partial Public Class FormMain
                 Dim targetUnitOfMeasure As String = weightUm
                 wert = record("TargetMode")
                 If wert IsNot Nothing AndAlso IsNumeric(wert) Then
-                    Select Case CType(wert, TargetMode)
-                        Case TargetMode.g
+                    Select Case CType(wert, UM)
+                        Case UM.GR
                             targetUnitOfMeasure = "g"
-                        Case TargetMode.kg
+                        Case UM.KG
                             targetUnitOfMeasure = "kg"
-                        Case TargetMode.pcs
+                        Case UM.PCS
                             targetUnitOfMeasure = "PCS"
                     End Select
                 End If

@@ -1,8 +1,6 @@
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly currentOperator As GlobalConstants.operatorDataList
-    Private lastOrder As String
 
 #Region "Database methods"
     Private Sub UpdateTransactions()

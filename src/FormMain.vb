@@ -27,6 +27,8 @@ Partial Public Class FormMain
             userEditAllow As Boolean, pmuUpdateMode As Integer, pmuUpdating As Decimal,
             manualTransactionEnabled As Boolean, jobStorageMode As Integer, customDescriptionJob As String,
             customDescriptionBatch As String, customDescriptionDdt As String
+    Private defaultDescrJob As String, defaultHeadNewJob As String, defaultHeadOpenJob As String,
+            defaultDescrBatch As String, defaultHeadBatch As String, defaultDescrDdt As String, defaultHeadDdt As String
 #End Region
 
 
@@ -144,6 +146,7 @@ Partial Public Class FormMain
     ''' </summary>
     Private scaleNet As Decimal, scaleTare As Decimal, scaleGross As Decimal, scalePmu As Decimal,
         scalePieces As Integer, scaleStable As Boolean
+    Private umNet As Integer = -1, prevNet As String, targetPreviousTime As Date, remoteBlingingTime As Date
     Private currentScale As Integer, currentPlatform As Integer
     Private ReadOnly scaleModel As Integer(), zeroChecked As Boolean(), scaleName As String(), scaleMinWeight As Decimal()
     Private currentSeparator As String, remoteTransactionMode As Integer, remoteStoring As Boolean,

@@ -286,7 +286,7 @@ Public Class FormPackage
                 formProduct.Height += 50
             Loop
 
-            formProduct.StorageMode = StorageMode.NonStoraged
+            formProduct.StorageMode = STORAGE_MODE.MIXED
             formProduct.OpenInSelectionMode = True
             formProduct.LblDescrTemporaryItem.Visible = False
             formProduct.PnlTemporaryItem.Visible = False

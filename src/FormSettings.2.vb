@@ -7,7 +7,7 @@ Partial Public Class FormSettings
     ''' Runs when the form is first displayed, so it records the port selections as they stand on
     ''' opening. Slot 0 holds scale port 1, slot 1 scale port 2 and slot 2 the remote controls port.
     ''' </summary>
-    Private Sub Form_Shown(sender As Object, e As EventArgs)
+    Private Sub Form_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ChangeColor()
         ' SelectedIndex is -1 when a combo box has no selection, so any slot can hold -1. The
         ' array must have at least three elements, or these assignments throw

@@ -476,7 +476,7 @@ Partial Public Class FormSettings
 
 #Region "    Form Events    "
     ' Controllo validità
-    Private Sub FormSettings_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormSettings_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Each failing check below overwrites v, so only the last failure is reported. The
         ' workstation check wins over the agency, which wins over the addresses and the scale
@@ -556,7 +556,7 @@ Partial Public Class FormSettings
         End If
 
     End Sub
-    Private Sub Form_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Form_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
 
         Opacity = 0.0
 

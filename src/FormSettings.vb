@@ -70,7 +70,7 @@ Partial Public Class FormSettings
     ''' it. Its elements can still be written afterwards. Until it is assigned, the field is
     ''' Nothing, and indexing it then throws.
     ''' </summary>
-    Private ReadOnly lastPortIndex As Integer()
+    Private ReadOnly lastPortIndex As Integer() = New Integer(2) {}
 
     ''' <summary>
     ''' The page numbers run from 0 to 3 with no gaps and must stay distinct. Changing one value

@@ -17,6 +17,10 @@ Module GlobalConstants
   Public Const STR_NESSUNO As String = "<nessuno>"
   Public Const STR_DEFAULT As String = "<predefinita>"
 
+  Public Const ACK As String = ChrW(6)
+  Public Const NAK As String = ChrW(21)
+  Public Const EOT As String = ChrW(4)
+
   Public Const COLORS_CLEAR As Integer = 0
   Public Const COLORS_DARK As Integer = 1
 
@@ -172,6 +176,14 @@ Module GlobalConstants
     GR
     KG
     PCS
+  End Enum
+
+  Public Enum GroupMode
+    A_Only = 1
+    B_Only = 2
+    Remote_A = 3
+    Remote_B = 4
+    A_B = 5
   End Enum
 
 #End Region

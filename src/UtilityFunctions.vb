@@ -135,4 +135,47 @@ Module UtilityFunctions
     End If
   End Sub
 
+  ''' <summary>
+  ''' Pads text to width with the given alignment; longer text is cut only when cut is True.
+  ''' </summary>
+  Public Function TextAlign(ByVal text As String, ByVal width As Integer, ByVal alignment As HorizontalAlignment, ByVal cut As Boolean) As String
+    If String.IsNullOrEmpty(text) Then Return String.Empty
+    If text.Length >= width Then
+      If cut Then Return text.Substring(0, width)
+      Return text
+    End If
+    Select Case alignment
+      Case HorizontalAlignment.Right
+        Return text.PadLeft(width)
+      Case HorizontalAlignment.Center
+        Return text.PadLeft((width + text.Length) \ 2).PadRight(width)
+      Case Else
+        Return text.PadRight(width)
+    End Select
+  End Function
+
+  ''' <summary>
+  ''' The picture as the label printer's graphic command (GW x,y,bytes per row,rows,data), scaled
+  ''' to length dots wide; a set bit leaves the dot white.
+  ''' </summary>
+  Public Function EPL_Image(ByVal picture As Image, ByVal x As Integer, ByVal y As Integer, ByVal length As Integer) As String
+    If picture Is Nothing OrElse length <= 0 Then Return String.Empty
+    Dim bytesPerRow As Integer = (length + 7) \ 8
+    Dim rows As Integer = Math.Max(1, CInt(picture.Height * length / picture.Width))
+    Dim result As New System.Text.StringBuilder("GW" & x & "," & y & "," & bytesPerRow & "," & rows & ",")
+    Using bmp As New Bitmap(picture, length, rows)
+      For row As Integer = 0 To rows - 1
+        For b As Integer = 0 To bytesPerRow - 1
+          Dim value As Integer = 0
+          For bit As Integer = 0 To 7
+            Dim col As Integer = b * 8 + bit
+            If col >= length OrElse bmp.GetPixel(col, row).GetBrightness() >= 0.5 Then value = value Or (&H80 >> bit)
+          Next
+          result.Append(ChrW(value))
+        Next
+      Next
+    End Using
+    Return result.Append(vbLf).ToString()
+  End Function
+
 End Module

@@ -1177,6 +1177,10 @@ Namespace My
         End Sub
         
         Private Shared Sub CheckNewVersion()
+            ' Mono raises SettingsLoaded again when a value is set after Reload: run once.
+            Static checking As Boolean
+            If checking Then Return
+            checking = True
             If ((My.Settings.Properties("NewVersion") IsNot Nothing) AndAlso CBool(My.Settings("NewVersion"))) Then
                 My.Settings.Upgrade()
                 My.Settings.Reload()
