@@ -4,32 +4,40 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
-pids=()
-trap 'for p in "${pids[@]}"; do kill "$p" 2>/dev/null || true; done' EXIT
+trap 'pkill -P $$ 2>/dev/null || true' EXIT
 
 wait_port() {
   for _ in $(seq 100); do (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null && return 0; sleep 0.2; done
   echo "nothing listens on port $1" >&2; return 1
 }
 
-start_stubs() {  # $1: the database file of the SQL Server stand-in
-  mono stubs/SqlServer/bin/Debug/net48/SqlServerStub.exe 14330 "$1" & pids+=($!)
+start_stubs() {  # $1: a folder for the database file and the scale's input
+  mono stubs/SqlServer/bin/Debug/net48/SqlServerStub.exe 14330 "$1/pccount.db" &
+  # Lines appended to $SCALE_INPUT reach the scale stand-in's standard input ("gross 1.5", ...).
+  export SCALE_INPUT="$1/scale.in"
+  touch "$SCALE_INPUT"
+  tail -f "$SCALE_INPUT" | mono stubs/Scale/bin/Debug/net48/ScaleStub.exe --gross 1.25 --pmu 2.5 &
   wait_port 14330
+  wait_port 2101
 }
 
 on_display() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
 
-dotnet build stubs/SqlServer -nologo -v q
+dotnet build stubs/SqlServer -nologo -v q -clp:ErrorsOnly
+dotnet build stubs/Scale -nologo -v q -clp:ErrorsOnly
 case "${1:-}" in
   test)
-    dotnet build tests -nologo -v q
+    dotnet build tests -nologo -v q -clp:ErrorsOnly
     work=$(mktemp -d)
-    start_stubs "$work/pccount.db"
+    start_stubs "$work"
     # The runner sits beside the tests, so that the program finds its files beside the entry assembly.
     cp -n ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* tests/bin/Debug/net48/
     cp tests/bin/Debug/net48/PCCount.Tests.dll.config tests/bin/Debug/net48/xunit.console.exe.config
+    # The tests keep their settings to themselves: user settings under $HOME, global ones beside the exe.
+    # The shared settings file names its table after the entry assembly, here the runner.
+    sed 's/PCCount/xunit.console/g' src/Settings.config > tests/bin/Debug/net48/Settings.config
     status=0
-    (cd tests/bin/Debug/net48 && on_display mono xunit.console.exe PCCount.Tests.dll -noshadow -parallel none -appdomains denied -xml "$work/results.xml") || status=$?
+    (cd tests/bin/Debug/net48 && HOME="$work" on_display mono xunit.console.exe PCCount.Tests.dll -noshadow -parallel none -appdomains denied -xml "$work/results.xml") || status=$?
     python3 - "$work/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as E
 a = E.parse(sys.argv[1]).getroot().find("assembly")
@@ -38,9 +46,9 @@ PY
     exit $status
     ;;
   start)
-    dotnet build src -nologo -v q
+    dotnet build src -nologo -v q -clp:ErrorsOnly
     mkdir -p "${PCCOUNT_DATA:=$HOME/.pccount}"
-    start_stubs "$PCCOUNT_DATA/pccount.db"
+    start_stubs "$PCCOUNT_DATA"
     on_display mono src/bin/Debug/net48/PCCount.exe
     ;;
   *) echo "usage: bash run.sh test|start" >&2; exit 2 ;;

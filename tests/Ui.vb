@@ -18,6 +18,8 @@ Public Module Ui
             If host IsNot Nothing Then Return
             Dim t As New Thread(
                 Sub()
+                    ' As the program's start does before its first window.
+                    GlobalMessages.SetDictionary()
                     host = New Control()
                     host.CreateControl()
                     poll = New System.Windows.Forms.Timer With {.Interval = 50}
