@@ -82,7 +82,7 @@ Module GlobalMessages
         AddMessage("Codice di attivazione temporanea scaduto il dd/mm/aaaa." & vbNewLine &
                    "Se non si dispone di un codice per l'attivazione definitiva del software" & vbNewLine &
                    "cliccare sul tasto ""Richiedi Attivazione"" per effettuare la richiesta di attivazione" & vbNewLine &
-                   "via email o contattare direttamente IXDEZO SRL al numero (+39) 0331 219156.",
+                   "via email o contattare direttamente IXDEZO SRL al numero (+39) 0000 123456.",
                    "Temporary activation code expired on dd/mm/aaaa." & vbNewLine &
                    "If you do not have a code for the defined activation of the software" & vbNewLine &
                    "press the key ""Require Activation"" or directly contact IXDEZO SRL at (+39) 0000 000000")
@@ -95,7 +95,7 @@ Module GlobalMessages
                    "we are about to contact the FINANCE POLICE!")
         AddMessage("Inserire il Codice di Attivazione nell'apposita casella per attivare il programma." & vbNewLine &
                    "Se non si dispone del Codice di Attivazione cliccare su ""Richiedi Attivazione"" per effettuare la richiesta via email" & vbNewLine &
-                   "o contattare direttamente IXDEZO SRL al numero (+39) 0331 219156.",
+                   "o contattare direttamente IXDEZO SRL al numero (+39) 0000 123456.",
                    "Insert the Activation Code in the apposite box to activate the program." & vbNewLine &
                    "If you do not have the Activation Code press ""Request Activation"" to ask for it through email" & vbNewLine &
                    "or directly contact IXDEZO SRL at (+39) 0000 000000.")
@@ -111,7 +111,7 @@ Module GlobalMessages
                    "Request successfully sent." & vbNewLine &
                    "The activation code will be provided by IXDEZO SRL as soon as possible.")
         AddMessage("Impossibile inviare la richiesta di attivazione tramite posta elettronica." & vbNewLine &
-                   "Contattare IXDEZO SRL al numero (+39) 0331 219156 per ottenere il codice di attivazione.",
+                   "Contattare IXDEZO SRL al numero (+39) 0000 123456 per ottenere il codice di attivazione.",
                    "Unable to send the activation request through email." & vbNewLine &
                    "Contact IXDEZO SRL at (+39) 0000 000000 to get the activation code.")
         AddMessage("Inserire i dati richiesti nelle caselle ""Ragione sociale"" e ""Email"".",
@@ -119,7 +119,7 @@ Module GlobalMessages
         AddMessage("L'indirizzo di posta elettronica inserito non è corretto.",
                    "Incorrect email address.")
         AddMessage("Connessione a internet non disponibile." & vbNewLine &
-                   "Contattare IXDEZO SRL al numero (+39) 0331 219156 per ottenere il codice di attivazione.",
+                   "Contattare IXDEZO SRL al numero (+39) 0000 123456 per ottenere il codice di attivazione.",
                    "Internet connection is not available." & vbNewLine &
                    "Contact IXDEZO SRL at (+39) 0000 000000 to get the activation code.")
 
@@ -147,7 +147,7 @@ Module GlobalMessages
 
         ' richiesta attivazione via email
         AddMessage("Richiesta codice di attivazione", "Activation code request")
-        AddMessage("attivazione@ixdezo.it", "activation@ixdezo.example")
+        AddMessage("attivazione@activation.example", "activation@ixdezo.example")
 
         ' generale
         AddMessage("Nessun" & vbNewLine & "ARTICOLO", "ITEM" & vbNewLine & "Not selected")
@@ -161,6 +161,7 @@ Module GlobalMessages
         ' finezza  bilancia
         AddMessage("PROBLEMA...", "PROBLEM...")
         AddMessage("Problemi di comunicazione...", "Communication troubles...")
+        AddMessage("Errore lettore barcode...", "Barcode reader error...")
         AddMessage("NON RAGGIUNGIBILE...", "NOT FOUND...")
 
         AddMessage("Operazione completata...", "Operation completed...")
@@ -283,6 +284,7 @@ Module GlobalMessages
         AddMessage("Piattaforma", "Platform")
         AddMessage("Bilancia remota", "Remote scale")
         AddMessage("Sincronizzazione archivi in corso...", "Database synchronization in progress...")
+        AddMessage("Automezzo :", "Vehicle :")
         AddMessage("Problemi nella sincronizzazione degli archivi...", "Database synchronization troubles...")
         AddMessage(" non presente...", " not found...")
         AddMessage("Pezzi", "Pieces")
