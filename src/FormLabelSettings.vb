@@ -160,6 +160,7 @@ Public Class FormLabelSettings
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
         'Save Global or Personal Label Settings from Fields to My.Settings
         SavePageSettings()
+        My.Settings.Save()
 
         ' Set before Close so that ShowDialog returns OK.
         DialogResult = Windows.Forms.DialogResult.OK

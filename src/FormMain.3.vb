@@ -252,6 +252,7 @@ Partial Public Class FormMain
         customDescriptionJob = My.Settings.CustomJobDescription
         customDescriptionBatch = My.Settings.CustomBatchDescription
         customDescriptionDdt = My.Settings.CustomDdtDescription
+        DarkColors = My.Settings.DarkColors_Local
         SetCustomDescriptions()
     End Sub
 
@@ -819,12 +820,10 @@ Partial Public Class FormMain
             LoadGeneralSettings()
             SetRequiredFields()
             UpdateJobControls()
-            ' FormSettings already switched the theme live; this covers a switch it could not show.
-            If DarkColors <> My.Settings.DarkColors_Local Then DarkColors = My.Settings.DarkColors_Local
             StopConnection()
             StartConnection()
-            UpdateScaleControls()
             StartRemoteControls()
+            UpdateScaleControls()
             ' The labels read Logo.png beside the program once and keep it in printerLogo.
             If frmSettings.LabelLogo IsNot Nothing Then
                 Try

@@ -143,6 +143,7 @@ Public Class FormPageSettings
 
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
         SavePageSettings()
+        My.Settings.Save()
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
@@ -203,10 +204,10 @@ Public Class FormPageSettings
             Dim convertedCustomHeight As Integer = CInt(Math.Round(CDbl(NumCustomHeight.Value) * 3.937, 0))
             If pageLandscape Then
                 pageSizes(7).Width = convertedCustomHeight
-                pageSizes(7).Width = convertedCustomWidth
+                pageSizes(7).Height = convertedCustomWidth
             Else
                 pageSizes(7).Width = convertedCustomWidth
-                pageSizes(7).Width = convertedCustomHeight
+                pageSizes(7).Height = convertedCustomHeight
             End If
         End If
     End Sub
