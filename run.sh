@@ -36,14 +36,15 @@ case "${1:-}" in
     # The tests keep their settings to themselves: user settings under $HOME, global ones beside the exe.
     # The shared settings file names its table after the entry assembly, here the runner.
     sed 's/PCCount/xunit.console/g' src/Settings.config > tests/bin/Debug/net48/Settings.config
-    status=0
-    (cd tests/bin/Debug/net48 && HOME="$work" on_display mono xunit.console.exe PCCount.Tests.dll -noshadow -parallel none -appdomains denied -xml "$work/results.xml") || status=$?
+    (cd tests/bin/Debug/net48 && HOME="$work" on_display timeout 2700 mono xunit.console.exe PCCount.Tests.dll -noshadow -parallel none -appdomains denied -xml "$work/results.xml") || true
+    # The results file decides: Mono may abort at exit while the program's threads still run.
     python3 - "$work/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as E
 a = E.parse(sys.argv[1]).getroot().find("assembly")
-print(f"tests: {int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed")
+passed, failed = int(a.get("passed")), int(a.get("failed")) + int(a.get("errors", 0))
+print(f"tests: {passed} passed, {failed} failed")
+sys.exit(1 if failed or not passed else 0)
 PY
-    exit $status
     ;;
   start)
     dotnet build src -nologo -v q -clp:ErrorsOnly
