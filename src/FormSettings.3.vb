@@ -438,7 +438,6 @@ Partial Public Class FormSettings
         ' Restituisce OK alla form chiamante per farle controllare le nuove impostazioni
         DialogResult = DialogResult.OK
         ' FormClosing validates the fields before the dialog really closes.
-        Close()
 
     End Sub
     Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
