@@ -13,7 +13,9 @@ Public Class FormCustomer
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
         ' DialogResult must be OK before Close so the name check in FormClosing applies.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Close()
+        ' Under Mono setting DialogResult already runs the closing check, which puts it back to None
+        ' on a refusal; Close would then shut the dialog past the check.
+        If Me.DialogResult = System.Windows.Forms.DialogResult.OK Then Me.Close()
     End Sub
     Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel

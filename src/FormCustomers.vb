@@ -362,7 +362,9 @@ Public Class FormCustomers
     'Solo nella modalita a selezione verifica la presenza di righe selezionate
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
         Me.DialogResult = DialogResult.OK
-        Me.Close()
+        ' Under Mono setting DialogResult already runs the closing check, which puts it back to None
+        ' on a refusal; Close would then shut the dialog past the check.
+        If Me.DialogResult = DialogResult.OK Then Me.Close()
     End Sub
     Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click, BtnClose.Click
         Me.DialogResult = DialogResult.Cancel
@@ -499,7 +501,8 @@ Public Class FormCustomers
             Me.BtnSave.Enabled = True
 
             Me.Validate()
-            Me.CurrentBindingSource.EndEdit()
+            ' Mono's AddNew leaves the position on the old row, so the new row itself is ended.
+            row.EndEdit()
 
         End If
 

@@ -348,7 +348,9 @@ Public Class FormPackages
     'gestione bottone ok
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
         DialogResult = DialogResult.OK
-        Close()
+        ' Under Mono setting DialogResult already runs the closing check, which puts it back to None
+        ' on a refusal; Close would then shut the dialog past the check.
+        If DialogResult = DialogResult.OK Then Close()
     End Sub
     'gestione bottone annullamento uscita immediata
     Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click, BtnClose.Click
@@ -549,7 +551,8 @@ Public Class FormPackages
             ' Validate and EndEdit commit the row to the DataTable only; the database is written
             ' only by Save.
             Me.Validate()
-            CurrentBindingSource.EndEdit()
+            ' Mono's AddNew leaves the position on the old row, so the new row itself is ended.
+            currentRow.EndEdit()
         End If
     End Sub
     'modifica

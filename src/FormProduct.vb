@@ -80,7 +80,9 @@ Public Class FormProduct
 #Region "Dialog result"
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
         DialogResult = DialogResult.OK 'Chiude la form con pulsante OK
-        Close()
+        ' Under Mono setting DialogResult already runs the closing check, which puts it back to None
+        ' on a refusal; Close would then shut the dialog past the check.
+        If DialogResult = DialogResult.OK Then Close()
     End Sub
 
     Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click

@@ -487,7 +487,9 @@ Public Class FormProducts
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
         DialogResult = Windows.Forms.DialogResult.OK
         ' FormClosing may still cancel this close.
-        Close()
+        ' Under Mono setting DialogResult already runs the closing check, which puts it back to None
+        ' on a refusal; Close would then shut the dialog past the check.
+        If DialogResult = Windows.Forms.DialogResult.OK Then Close()
     End Sub
 
     ''' <summary>
@@ -599,7 +601,8 @@ Public Class FormProducts
             BtnSave.Enabled = True
             Validate()
             ' This commits the row to DataSetMain only; the database is written on Save.
-            CurrentBindingSource.EndEdit()
+            ' Mono's AddNew leaves the position on the old row, so the new row itself is ended.
+            newRow.EndEdit()
         End If
     End Sub
 
