@@ -174,7 +174,9 @@ Public Class FormJob
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
         ' Closing goes through Form_FormClosing, which checks the entry before the dialog returns.
         Me.DialogResult = DialogResult.OK
-        Me.Close()
+        ' Under Mono setting DialogResult already runs the closing check, which puts it back to None
+        ' on a refusal; Close would then shut the dialog past the check.
+        If Me.DialogResult = DialogResult.OK Then Me.Close()
     End Sub
 
     ' LIST JOBS DOUBLE CLICK

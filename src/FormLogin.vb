@@ -16,7 +16,9 @@ Public Class FormLogin
 
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
         Me.DialogResult = DialogResult.OK
-        Me.Close()
+        ' Under Mono setting DialogResult already runs the closing check, which puts it back to None
+        ' on a refusal; Close would then shut the dialog past the check.
+        If Me.DialogResult = DialogResult.OK Then Me.Close()
     End Sub
 
     Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
@@ -320,7 +322,7 @@ Public Class FormLogin
         If e.KeyCode = Keys.Enter Then
             e.Handled = True
             Me.DialogResult = DialogResult.OK
-            Me.Close()
+            If Me.DialogResult = DialogResult.OK Then Me.Close()
         End If
     End Sub
 

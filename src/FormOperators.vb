@@ -183,7 +183,8 @@ Public Class FormOperators
                     If imageOperator.Tag.ToString = IMAGE_NEW Then
                         imageOperator.Tag = IMAGE_CUSTOM
                         Dim bitmap As New Bitmap(imageOperator)
-                        bitmap.Save(fullPath, System.Drawing.Imaging.ImageFormat.Png)
+                        ' Under Mono the image is written by libgdiplus, which takes "\" literally (no MONO_IOMAP).
+                        bitmap.Save(fullPath.Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
                     ElseIf imageOperator.Tag.ToString = IMAGE_DEFAULT AndAlso My.Computer.FileSystem.FileExists(fullPath) Then
                         My.Computer.FileSystem.DeleteFile(fullPath, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                     End If
@@ -259,6 +260,8 @@ Public Class FormOperators
             'Attach the subgroup filtering to the bindingSource
             CurrentBindingSource.Filter = UtilityFunctions.WorkStationFilter
             CurrentTableAdapter.Fill(DataSetMain.Operators)
+            ' Mono's grid raises no RowsAdded for rows it binds, so their pictures are loaded here.
+            DataGridTable_RowsAdded(DataGridTable, New DataGridViewRowsAddedEventArgs(0, DataGridTable.RowCount))
         Catch ex As Exception
             ShowMessage(ex.Message, True, 5000)
         End Try
@@ -307,8 +310,11 @@ Public Class FormOperators
             newRowView("Password") = modifyOperator.TxbPassword.Text
             newRowView("Admin") = modifyOperator.ChbAdmin.Checked
             newRowView("WorkStation") = fMain.Workstation
+            ' Mono's AddNew leaves the position on the old row, so the new row itself is ended.
+            newRowView.EndEdit()
             'Refresh the image of the current row
-            DataGridTable.Item(ColumnImage.Index, DataGridTable.CurrentRow.Index).Value = modifyOperator.PicOperator.Image
+            ' Mono's grid keeps no current row for a row added this way, so the new row is found by its index.
+            DataGridTable.Item(ColumnImage.Index, CurrentBindingSource.IndexOf(newRowView)).Value = modifyOperator.PicOperator.Image
         End If
         Opacity = 1
     End Sub
