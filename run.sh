@@ -21,6 +21,12 @@ start_stubs() {  # $1: a folder for the database file and the scale's input
   wait_port 2101
 }
 
+start_cups() {  # the CUPS PDF queue "PDF" (Debian's cups-pdf) that labels and reports print to
+  [ "$(lpstat -r 2>/dev/null)" = "scheduler is running" ] || cupsd </dev/null >/dev/null 2>&1
+  for _ in $(seq 50); do [ "$(lpstat -r 2>/dev/null)" = "scheduler is running" ] && break; sleep 0.2; done
+  lpstat -v PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+}
+
 on_display() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
 
 dotnet build stubs/SqlServer -nologo -v q -clp:ErrorsOnly
@@ -30,13 +36,22 @@ case "${1:-}" in
     dotnet build tests -nologo -v q -clp:ErrorsOnly
     work=$(mktemp -d)
     start_stubs "$work"
+    start_cups
+    # The spooler stand-in's raw jobs (direct-mode labels) stay with this run.
+    export WINSPOOL_SPOOL_DIR="$work/spool"
     # The runner sits beside the tests, so that the program finds its files beside the entry assembly.
     cp -n ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* tests/bin/Debug/net48/
     cp tests/bin/Debug/net48/PCCount.Tests.dll.config tests/bin/Debug/net48/xunit.console.exe.config
     # The tests keep their settings to themselves: user settings under $HOME, global ones beside the exe.
     # The shared settings file names its table after the entry assembly, here the runner.
     sed 's/PCCount/xunit.console/g' src/Settings.config > tests/bin/Debug/net48/Settings.config
-    (cd tests/bin/Debug/net48 && HOME="$work" on_display timeout 2700 mono xunit.console.exe PCCount.Tests.dll -noshadow -parallel none -appdomains denied -xml "$work/results.xml") || true
+    # Mono's native drawing code has been seen to crash now and then: a run that ends without its
+    # results is run once more.
+    for attempt in 1 2; do
+      (cd tests/bin/Debug/net48 && HOME="$work" MONO_DEBUG=no-gdb-backtrace on_display timeout 1200 mono xunit.console.exe PCCount.Tests.dll -noshadow -parallel none -appdomains denied -xml "$work/results.xml") || true
+      [ -f "$work/results.xml" ] && break
+      echo "the test run ended without its results; running it again" >&2
+    done
     # The results file decides: Mono may abort at exit while the program's threads still run.
     python3 - "$work/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as E
@@ -50,6 +65,7 @@ PY
     dotnet build src -nologo -v q -clp:ErrorsOnly
     mkdir -p "${PCCOUNT_DATA:=$HOME/.pccount}"
     start_stubs "$PCCOUNT_DATA"
+    start_cups
     on_display mono src/bin/Debug/net48/PCCount.exe
     ;;
   *) echo "usage: bash run.sh test|start" >&2; exit 2 ;;

@@ -60,7 +60,9 @@ Namespace Global.OnBarcode.Barcode
 
             Dim moduleWidth As Integer = Math.Max(1, CInt(X))
             Dim barHeight As Integer = Math.Max(1, CInt(Y))
-            Dim font As New Font(FontFamily.GenericSansSerif, 10 * moduleWidth, GraphicsUnit.Pixel)
+            ' A font only for the text: FormTransaction draws barcodes on a worker thread, and fonts made
+            ' there beside the window's own can crash libgdiplus.
+            Dim font As Font = If(ShowText, New Font(FontFamily.GenericSansSerif, 10 * moduleWidth, GraphicsUnit.Pixel), Nothing)
             Dim textHeight As Integer = 0
             If ShowText Then textHeight = CInt(Math.Ceiling(font.GetHeight()))
 
@@ -80,7 +82,7 @@ Namespace Global.OnBarcode.Barcode
                     End If
                 End Using
             End Using
-            font.Dispose()
+            font?.Dispose()
 
             Return bmp
         End Function
