@@ -435,6 +435,9 @@ Partial Public Class FormMain
         ' Open form for remote control
         StartRemoteControls()
 
+        ' Open the barcode scanner port
+        InitializeBarcode()
+
         ' Initialize database
         InitializeDatabase()
 
