@@ -32,10 +32,6 @@ Public Class ArchiveTests
     End Sub
 
     ''' <summary>A click on a control that has no PerformClick (the dock's panels, the date labels).</summary>
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>
     ''' Clicks a dock button without waiting (the window opens modally behind the dock's backdrop)
     ''' and returns the window once it shows.

@@ -18,11 +18,7 @@ Public Class PrintingTests
 
     Private Shared Function OpenMain() As FormMain
         Ui.Clear()
-        Dim main As FormMain = Ui.Run(Function()
-                                          Dim f = Global.PC_Count.My.MyProject.Forms.FormMain
-                                          f.Show()
-                                          Return f
-                                      End Function)
+        Dim main As FormMain = Ui.ShowMain()
         Assert.True(Ui.WaitFor(Function() main.CurrentNet > 0, 15000))
         Return main
     End Function

@@ -16,14 +16,6 @@ Public Class SettingsTests
         End Get
     End Property
 
-    Private Shared Function ShownMain() As FormMain
-        Return Ui.Run(Function()
-                          Dim f = Global.PC_Count.My.MyProject.Forms.FormMain
-                          f.Show()
-                          Return f
-                      End Function)
-    End Function
-
     ''' <summary>Clicks the dock's settings button as a user does; waits for ShowSettings to end.</summary>
     Private Shared Sub ClickSettings(main As FormMain)
         Dim done As Boolean, failure As Exception = Nothing
@@ -85,7 +77,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub OkRefusesEachBadFieldWithItsMessageAndCancelLeavesTheSettings()
-        Dim main As FormMain = ShownMain()
+        Dim main As FormMain = Ui.ShowMain()
         Dim saved = Snapshot()
         Dim shownScale As String = Ui.Run(Function() main.LblScale.Text)
         Dim dark As Boolean = Ui.Run(Function() main.DarkColors)
@@ -142,7 +134,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub OkSavesAndAppliesTheSettingsAndARestartKeepsThem()
-        Dim main As FormMain = ShownMain()
+        Dim main As FormMain = Ui.ShowMain()
         Dim saved = Snapshot()
         Try
             Ui.Clear()
@@ -173,7 +165,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub DatabaseSyncToolLeadsToTheArchivesSentToTheScale()
-        Dim main As FormMain = ShownMain()
+        Dim main As FormMain = Ui.ShowMain()
         ' One product of this agency, for the sync to send.
         Dim adapter As New ProductsTableAdapter()
         Dim products As New DataSetMain.ProductsDataTable()

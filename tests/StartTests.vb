@@ -25,11 +25,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub MainWindowLoadsWithTheStandIns()
-        Dim main As FormMain = Ui.Run(Function()
-                                          Dim f = Global.PC_Count.My.MyProject.Forms.FormMain
-                                          f.Show()
-                                          Return f
-                                      End Function)
+        Dim main As FormMain = Ui.ShowMain()
         ' The scale stand-in's weight reaches the window.
         Assert.True(Ui.WaitFor(Function() main.CurrentNet > 0, 15000))
         Assert.Equal(1.25D, Ui.Run(Function() main.CurrentGross))

@@ -62,6 +62,20 @@ Public Module Ui
         End SyncLock
     End Sub
 
+    ''' <summary>The main window, shown as the program shows it behind the activation check.</summary>
+    Public Function ShowMain() As FormMain
+        Return Run(Function()
+                       Dim f = Global.PC_Count.My.MyProject.Forms.FormMain
+                       f.Show()
+                       Return f
+                   End Function)
+    End Function
+
+    ''' <summary>Clicks a control as the mouse does (panels and labels have no PerformClick).</summary>
+    Public Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     Public Sub Clear()
         SyncLock answers
             answers.Clear()

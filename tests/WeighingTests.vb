@@ -13,11 +13,7 @@ Public Class WeighingTests
     Private ReadOnly main As FormMain
 
     Public Sub New()
-        main = Ui.Run(Function()
-                          Dim f = Global.PC_Count.My.MyProject.Forms.FormMain
-                          f.Show()
-                          Return f
-                      End Function)
+        main = Ui.ShowMain()
         Ui.Clear()
         Assert.True(AtStart(20000))
     End Sub
@@ -65,11 +61,6 @@ Public Class WeighingTests
                                           f.NumValue.Value = value
                                           Press(f.BtnOk)
                                       End Sub)
-    End Sub
-
-    ''' <summary>Clicks a control as the mouse does (panels and labels have no PerformClick).</summary>
-    Private Shared Sub Click(control As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Clicks a main-window button without waiting, and returns the dialog it opens, for a
