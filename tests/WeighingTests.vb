@@ -526,4 +526,20 @@ Public Class WeighingTests
         Assert.Empty(Rows(job))
     End Sub
 
+    <Fact>
+    Public Sub StoreFailsWhenTheScalesProgressiveDoesNotChange()
+        Dim job As String = Begin()
+        Assert.Null(Store(main.BtnStore))
+        ' The stand-in acknowledges the next store but keeps its progressive; the new load shows
+        ' that it read the line.
+        Scale("hold 1", "gross 1.5")
+        Try
+            Assert.True(Ui.WaitFor(Function() main.CurrentGross = 1.5D))
+            Assert.Equal("Memorizzazione fallita! Riprovare...", Store(main.BtnStore))
+        Finally
+            Scale("hold 0")
+        End Try
+        Assert.Single(Rows(job))
+    End Sub
+
 End Class

@@ -10,6 +10,7 @@
 '   gross X        the gross reading, kg        tare X       the tare, kg
 '   pmu X          the unit weight, g           stable 0|1   moving / stable
 '   platform N     the selected platform        quit         ends the program
+'   hold 0|1       1: stores are acknowledged but keep the progressive (a store the scale lost)
 ' Each command taken from the program (all but L) is written to standard output with its reply.
 '
 ' Messages end with EOT (04); a lone 04 is the program's keep-alive and gets no answer. Frames
@@ -50,7 +51,7 @@ Module ScaleStub
     Private ReadOnly stateLock As New Object
     Private gross As Decimal, tare As Decimal, pmu As Decimal, stable As Boolean = True
     Private platform As Integer = 1, model As Integer, capacity As Decimal = 30, decimals As Integer = 3
-    Private progressive As Integer
+    Private progressive As Integer, hold As Boolean
 
     ' Last stored weighing, answered to M
     Private lastPlatform As Integer = 1, lastNet As Decimal, lastTare As Decimal, lastPmu As Decimal, lastPieces As Long
@@ -103,6 +104,7 @@ Module ScaleStub
                         Case "pmu" : pmu = ToDecimal(words(1))
                         Case "stable" : stable = (words(1) <> "0")
                         Case "platform" : platform = CInt(words(1))
+                        Case "hold" : hold = (words(1) <> "0")
                         Case Else : Console.WriteLine("? " & line)
                     End Select
                 End SyncLock
@@ -205,7 +207,7 @@ Module ScaleStub
 
                 ElseIf body = "P" Then
                     If Status() = "S" And gross - tare > 0 Then
-                        progressive = progressive Mod 999999 + 1
+                        If Not hold Then progressive = progressive Mod 999999 + 1
                         lastPlatform = platform
                         lastNet = gross - tare
                         lastTare = tare
