@@ -11,24 +11,8 @@ Public Class MainWindowTests
 
     Private ReadOnly cleanup As New List(Of Action)
     Private ReadOnly failures As New List(Of Exception)
-    Private ReadOnly main As FormMain = Ui.Run(Function()
-                                                    Dim f = Global.PC_Count.My.MyProject.Forms.FormMain
-                                                    f.Show()
-                                                    shown = f
-                                                    Return f
-                                                End Function)
+    Private ReadOnly main As FormMain = Ui.ShowMain()
     Private Shared ReadOnly Settings As Global.PC_Count.My.MySettings = Global.PC_Count.My.MySettings.Default
-    Private Shared shown As FormMain
-
-    Shared Sub New()
-        ' The shared main window polls the scale as long as it is open, each poll on a new thread;
-        ' one falling while the runtime shuts down fails the whole run under Mono. It is closed
-        ' (its link stopped) as the process ends.
-        AddHandler AppDomain.CurrentDomain.ProcessExit,
-            Sub()
-                If shown IsNot Nothing AndAlso shown.IsHandleCreated Then shown.BeginInvoke(New Action(AddressOf shown.Close)).AsyncWaitHandle.WaitOne(3000)
-            End Sub
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Ui.Clear()
@@ -158,12 +142,7 @@ Public Class MainWindowTests
                                    main.Workstation = workstation
                                End Sub)
                     End Sub)
-        Answer(Of FormSettings)(Sub(f)
-                                    If f.TxbWorkstation.Text = String.Empty Then f.TxbWorkstation.Text = If(workstation = String.Empty, "Postazione 1", workstation)
-                                    change(f)
-                                    f.BtnOk.PerformClick()
-                                End Sub)
-        Press(main.PnlButton8)
+        Ui.ChangeSettings(main, change)
     End Sub
 
     Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)

@@ -66,10 +66,39 @@ Public Module Ui
     Public Function ShowMain() As FormMain
         Return Run(Function()
                        Dim f = Global.PC_Count.My.MyProject.Forms.FormMain
+                       If Not f.Visible Then
+                           ' The main window polls the scale as long as it is open, each poll on a new
+                           ' thread; one falling while the runtime shuts down fails the whole run under
+                           ' Mono. It is closed (its link stopped) as the process ends.
+                           AddHandler AppDomain.CurrentDomain.ProcessExit,
+                               Sub()
+                                   If f.IsHandleCreated Then f.BeginInvoke(New Action(AddressOf f.Close)).AsyncWaitHandle.WaitOne(3000)
+                               End Sub
+                       End If
                        f.Show()
                        Return f
                    End Function)
     End Function
+
+    ''' <summary>Changes settings as the user does: the dock's settings button, FormSettings, OK (the
+    ''' workstation in use typed in while none is saved: OK asks for one).</summary>
+    Public Sub ChangeSettings(main As FormMain, change As Action(Of FormSettings))
+        Dim failure As Exception = Nothing
+        Dim workstation As String = Run(Function() If(main.Workstation = String.Empty, "Postazione 1", main.Workstation))
+        OnShown(Of FormSettings)(Sub(f)
+                                     WaitFor(Function() f.BtnOk.CanSelect)
+                                     Try
+                                         If f.TxbWorkstation.Text = String.Empty Then f.TxbWorkstation.Text = workstation
+                                         change(f)
+                                         f.BtnOk.PerformClick()
+                                     Catch ex As Exception
+                                         failure = ex
+                                         f.BtnCancel.PerformClick()
+                                     End Try
+                                 End Sub)
+        Run(Sub() Click(main.PnlButton8))
+        If failure IsNot Nothing Then Throw failure
+    End Sub
 
     ''' <summary>Clicks a control as the mouse does (panels and labels have no PerformClick).</summary>
     Public Sub Click(c As Control)

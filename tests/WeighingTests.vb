@@ -104,21 +104,7 @@ Public Class WeighingTests
     ''' <summary>Changes the settings as the user does (settings button, FormSettings, OK); the
     ''' program then restarts its scale link.</summary>
     Private Sub Settings(change As Action(Of FormSettings))
-        Dim failure As Exception = Nothing
-        Ui.OnShown(Of FormSettings)(Sub(f)
-                                        Ui.WaitFor(Function() f.BtnOk.CanSelect)
-                                        Try
-                                            ' The station name FormLogin gives a new installation.
-                                            If f.TxbWorkstation.Text = String.Empty Then f.TxbWorkstation.Text = "Postazione 1"
-                                            change(f)
-                                            f.BtnOk.PerformClick()
-                                        Catch ex As Exception
-                                            failure = ex
-                                            f.BtnCancel.PerformClick()
-                                        End Try
-                                    End Sub)
-        Ui.Run(Sub() Click(main.PnlButton8))
-        If failure IsNot Nothing Then Throw failure
+        Ui.ChangeSettings(main, change)
         ' The weight shows again once the new link answers.
         Assert.True(Ui.WaitFor(Function() main.TlpSubSelectionsRight.Visible AndAlso main.CurrentStable, 15000))
     End Sub
