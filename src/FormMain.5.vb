@@ -19,15 +19,15 @@ Partial Public Class FormMain
             ' numScales must not exceed 2.
             Static timeOutCount(1) As Integer
 
-            ' Device_DataReceived sets ComunicationOpened on every reply, so Opened here means a
-            ' reply arrived since the last tick. It becomes Working again and the miss counter is
+            ' Device_DataReceived sets GETTING on every reply, so GETTING here means a
+            ' reply arrived since the last tick. It becomes CONNECTED again and the miss counter is
             ' cleared.
             If connectionStatus(i) = GETTING Then
                 connectionStatus(i) = CONNECTED
                 timeOutCount(i) = 0
             ElseIf connectionStatus(i) = CONNECTED Then
 
-                ' Working means no reply since the last tick, so the scale is polled again and the
+                ' CONNECTED means no reply since the last tick, so the scale is polled again and the
                 ' miss is counted.
                 SendCommand(i)
 
@@ -184,7 +184,7 @@ Partial Public Class FormMain
 
         End Select
 
-        ' This relies on the order of the ComunicationStatus values: Working and every value above
+        ' This relies on the order of the connection states: CONNECTED and every value above
         ' it may write.
         If connectionStatus(scale) >= CONNECTED Then
             If scale = 0 Then
@@ -228,7 +228,7 @@ Partial Public Class FormMain
     Private Sub Device_DataReceived(scale As Integer, data As String)
 
         ' Any reply, even a NAK or an unparsed frame, counts as life; CheckConnection turns this
-        ' into Working and clears the miss counter.
+        ' into CONNECTED and clears the miss counter.
         connectionStatus(scale) = GETTING
 
         ' ACK is tested before NAK, so data holding both is taken as ACK.
@@ -307,7 +307,7 @@ Partial Public Class FormMain
 
         ElseIf commandStatus(scale) >= INIT_SAMPLE Then
 
-            ' This branch relies on every sampling state being at or above ComunicationSampleInit.
+            ' This branch relies on every sampling state being at or above INIT_SAMPLE.
             ' The status letter is read at fixed offset 7, which Length > 7 guarantees.
             If data.Contains("SAMPLE") And data.Length > 7 Then
                 Select Case data.Substring(7, 1)
@@ -440,7 +440,7 @@ Partial Public Class FormMain
                 End If
 
                 ' Display and target bar are refreshed only while commandStatus is
-                ' ComunicationNone.
+                ' GET_WEIGHT.
                 If commandStatus(scale) = GET_WEIGHT Then
 
                     SetDisplayValues(status, strNet, strTare, strPmu, strPieces)
@@ -573,7 +573,7 @@ Partial Public Class FormMain
     Private Sub Device_StatusChange(scale As Integer, connection As Integer)
 
         ' The warning appears only when the current scale's status falls to a lower value from
-        ' above ComunicationDisabled, which relies on the enum order.
+        ' above DISCONNECTED, which relies on the enum order.
         If scale = currentScale AndAlso connectionStatus(scale) > DISCONNECTED And connectionStatus(scale) > connection Then
             ShowMessage(Translate("Comunicazione assente..."), True, 3000, False)
         End If
@@ -743,7 +743,7 @@ Partial Public Class FormMain
     Private Sub SetLedColor(scale As Integer, ledColor As Integer)
 
         Dim startIndex As Integer = 0
-        ' Scale 1 uses the upper half of remoteOutputsStatus. The loop assumes ModeBlinking is
+        ' Scale 1 uses the upper half of remoteOutputsStatus. The loop assumes LED_LAST is
         ' below half the length.
         If scale = 1 Then startIndex += remoteOutputsStatus.Length / 2
 
@@ -756,7 +756,7 @@ Partial Public Class FormMain
             End If
 
         Next
-        ' Blinking also lights the ModeGreen output of the same scale.
+        ' Yellow (blinking) also lights the LED_GREEN output of the same scale.
         If remoteOutputsStatus(LED_YELLOW + startIndex) = 1 Then remoteOutputsStatus(LED_GREEN + startIndex) = 1
 
     End Sub
