@@ -26,17 +26,11 @@ Namespace Global.System.Management
     End Class
 
     Public Class ManagementObjectCollection
-        Implements IEnumerable(Of ManagementObject)
+        Inherits ObjectModel.ReadOnlyCollection(Of ManagementObject)
 
-        Private ReadOnly items As New List(Of ManagementObject)
-
-        Public Function GetEnumerator() As IEnumerator(Of ManagementObject) Implements IEnumerable(Of ManagementObject).GetEnumerator
-            Return items.GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorUntyped() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return items.GetEnumerator()
-        End Function
+        Public Sub New()
+            MyBase.New(New List(Of ManagementObject))
+        End Sub
     End Class
 
     Public Class ManagementObject
@@ -53,17 +47,11 @@ Namespace Global.System.Management
     End Class
 
     Public Class PropertyDataCollection
-        Implements IEnumerable(Of PropertyData)
+        Inherits ObjectModel.ReadOnlyCollection(Of PropertyData)
 
-        Private ReadOnly items As New List(Of PropertyData)
-
-        Public Function GetEnumerator() As IEnumerator(Of PropertyData) Implements IEnumerable(Of PropertyData).GetEnumerator
-            Return items.GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorUntyped() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return items.GetEnumerator()
-        End Function
+        Public Sub New()
+            MyBase.New(New List(Of PropertyData))
+        End Sub
     End Class
 
     Public Class PropertyData
