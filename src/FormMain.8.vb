@@ -703,7 +703,12 @@ Partial Public Class FormMain
         transactionView("WorkStation") = lastTransaction.workStation
         transactionView("Agency") = lastTransaction.agency
         transactionView("Storage") = mode
+        ' Mono's AddNew leaves the position on the old row, so the new row itself is ended, and the
+        ' list then shows it, as the label printed after a store reads the list's position.
+        transactionView.EndEdit()
         UpdateTransactions()
+        Dim position As Integer = TransactionsBindingSource.Find("ID", transactionView("ID"))
+        If position >= 0 Then TransactionsBindingSource.Position = position
         UpdateProductStock(lastTransaction.productId, lastTransaction.weight, lastTransaction.pieces, mode)
     End Sub
 

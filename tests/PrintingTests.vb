@@ -169,6 +169,41 @@ Public Class PrintingTests
     End Sub
 
     <Fact>
+    Public Sub EachStoreOfAJobIsKeptAndLabelledFromItsOwnRow()
+        Dim main As FormMain = OpenMain()
+        Dim restore As Action = SetPrinting(main, True, False)
+        Ui.Run(Sub() main.SetOperator("Collaudo", Nothing, String.Empty, False))
+        Ui.OnShown(Of FormJob)(Sub(f) f.BtnOk.PerformClick())
+        Ui.Run(Sub() main.BtnNewJob.PerformClick())
+        Dim job As String = Ui.Run(Function() main.OrderText)
+        Dim before As String() = Files(SpoolFolder)
+        Try
+            For Each gross As Decimal In {1.6D, 0.9D}
+                File.AppendAllText(Environment.GetEnvironmentVariable("SCALE_INPUT"), "gross " & gross.ToString(CultureInfo.InvariantCulture) & vbLf)
+                Assert.True(Ui.WaitFor(Function() main.CurrentNet = gross AndAlso main.CurrentStable))
+                Ui.OnShown(Of FormTransaction)(Sub(f) f.BtnPrint.PerformClick())
+                Ui.Run(Sub() main.BtnStore.PerformClick())
+            Next
+            ' Both rows are in the database and in the job's list, and each label shows its own net.
+            Dim rows As New DataSetMain.TransactionsDataTable()
+            Call New TransactionsTableAdapter().Fill(rows)
+            Assert.Equal({1.6D, 0.9D}, rows.Select("Job = '" & job & "'", "ID").Select(Function(r) CDec(CSng(r("Weight")))))
+            Assert.Equal(2, Ui.Run(Function() main.TransactionsBindingSource.Count))
+            Dim labels As String() = NewFiles(SpoolFolder, before, 2).Select(Function(f) File.ReadAllText(f)).ToArray()
+            Assert.Equal(2, labels.Length)
+            Assert.Contains("""Netto " & 1.6D.ToString() & " kg""", labels(0))
+            Assert.Contains("""Netto " & 0.9D.ToString() & " kg""", labels(1))
+        Finally
+            File.AppendAllText(Environment.GetEnvironmentVariable("SCALE_INPUT"), "gross 1.25" & vbLf)
+            Ui.Run(Sub()
+                       main.BtnDeselectJob.PerformClick()
+                       main.DeselectOperator()
+                   End Sub)
+            restore()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DirectModeSpoolsTheDefaultTemplateOnceACopy()
         Dim main As FormMain = OpenMain()
         Dim restore As Action = SetPrinting(main, True, True)
@@ -261,14 +296,17 @@ Public Class PrintingTests
         Dim csv As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), name.Replace(" ", "_") & ".csv")
         Try
             WithWeighings(main, Sub(weighings)
-                                    Ui.OnShown(Of FormFieldSeparator)(Sub(f)
-                                                                          f.CmbSeparator.SelectedIndex = 2
-                                                                          f.BtnOk.PerformClick()
-                                                                      End Sub)
-                                    ' The window's export as its button sets it up, run on the window's thread: the
-                                    ' button's own thread puts Mono's windows on two threads, which crash at random.
-                                    Dim export As New ReportManagement With {.DataGrid = weighings.DataGridInput, .Title = name}
-                                    Ui.Run(Sub() GetType(ReportManagement).GetMethod("ExportData", Flags).Invoke(export, {csv}))
+                                    ' Exported twice to one file: tabs first, then ";" over it.
+                                    For Each index As Integer In {1, 2}
+                                        Ui.OnShown(Of FormFieldSeparator)(Sub(f)
+                                                                              f.CmbSeparator.SelectedIndex = index
+                                                                              f.BtnOk.PerformClick()
+                                                                          End Sub)
+                                        ' The window's export as its button sets it up, run on the window's thread: the
+                                        ' button's own thread puts Mono's windows on two threads, which crash at random.
+                                        Dim export As New ReportManagement With {.DataGrid = weighings.DataGridInput, .Title = name}
+                                        Ui.Run(Sub() GetType(ReportManagement).GetMethod("ExportData", Flags).Invoke(export, {csv}))
+                                    Next
                                 End Sub)
             ' One line a weighing, each field quoted, ";" between them.
             Dim line As String = File.ReadAllLines(csv).Single(Function(l) l.Contains(name))
