@@ -435,6 +435,9 @@ Partial Public Class FormMain
         ' Open form for remote control
         StartRemoteControls()
 
+        ' Show the scale's name and the switch button as the scale count allows
+        UpdateScaleControls()
+
         ' Open the barcode scanner port
         InitializeBarcode()
 
