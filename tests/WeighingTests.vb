@@ -252,6 +252,10 @@ Public Class WeighingTests
                    Assert.Equal(1.5D, main.CurrentGross)
                    Assert.Equal("1.400|0.100|2.0000", main.LblNet.Text & "|" & main.LblTare.Text & "|" & main.LblPmu.Text)
                    Assert.Equal("STABILE", main.LblStability.Text)
+                   ' The saved name of the only scale, whole, beside a switch button that is off.
+                   Assert.Equal(Global.PC_Count.My.Settings.ScaleName_1, main.LblScale.Text)
+                   Assert.True(TextRenderer.MeasureText(main.LblScale.Text, main.LblScale.Font).Width <= main.LblScale.Width)
+                   Assert.False(main.BtnScale.Enabled)
                End Sub)
         Scale("stable 0")
         Assert.True(Ui.WaitFor(Function() main.LblStability.Text = "IN MOVIMENTO..." AndAlso Not main.CurrentStable))
@@ -469,14 +473,27 @@ Public Class WeighingTests
     <Fact>
     Public Sub WeighingStoredAtTheScaleIsSavedWhenRemoteTransactionsAreOn()
         Begin()
+        ' A product and a customer, chosen at the scale by their record numbers as the archives are
+        ' sent to it: their positions in the agency's lists.
+        Dim products As New DataSetMain.ProductsDataTable(), customers As New DataSetMain.CustomersDataTable()
+        products.AddProductsRow(products.NewProductsRow())
+        products(0).Item("Code") = "P" & Now.Ticks : products(0).Item("Name") = "Vite" : products(0).Item("Agency") = main.Agency
+        customers.AddCustomersRow(customers.NewCustomersRow())
+        customers(0).Item("Name") = "Rossi Spa" : customers(0).Item("Agency") = main.Agency
+        Call New ProductsTableAdapter().Update(products)
+        Call New CustomersTableAdapter().Update(customers)
+        Dim ids As Integer() = {CInt(products(0).Item("ID")), CInt(customers(0).Item("ID"))}
+        Call New ProductsTableAdapter().Fill(products)
+        Call New CustomersTableAdapter().Fill(customers)
+        Dim codes As String() = New DataTable() {products, customers}.Select(Function(t, i) t.Select("Agency = '" & main.Agency & "'").ToList().FindIndex(Function(r) CInt(r("ID")) = ids(i)) + 1).Select(Function(n) CStr(n)).ToArray()
         ' The scale has a weighing stored before, so its next one changes a known progressive.
-        StoreAtTheScale()
+        Dim progressive As Integer = StoreAtTheScale() + 1
         Settings(Sub(f) f.CmbRemoteTransaction.SelectedIndex = 1)
         Try
             Dim table As New DataSetMain.TransactionsDataTable()
             Call New TransactionsTableAdapter().Fill(table)
             Dim last As Integer = If(table.Rows.Count = 0, 0, table.AsEnumerable().Max(Function(r) CInt(r("ID"))))
-            Dim progressive As Integer = StoreAtTheScale()
+            Scale("gross 1.6", "store " & String.Join(" ", codes))
             Dim stored As DataRow() = Nothing
             Assert.True(Ui.WaitFor(Function()
                                        Dim now As New DataSetMain.TransactionsDataTable()
@@ -485,7 +502,9 @@ Public Class WeighingTests
                                        Return stored.Length > 0
                                    End Function, 20000))
             Dim row As DataRow = Assert.Single(stored)
-            Assert.Equal("0|Pesatore|0|1|" & progressive, String.Join("|", row("Storage"), row("Operator"), row("IdScale"), row("IdPlatform"), row("AlibiMemory")))
+            Assert.Equal("1.6|" & ids(0) & "|Vite|" & ids(1) & "|Rossi Spa|0|Pesatore|0|1|" & progressive,
+                         String.Join("|", CDec(CSng(row("Weight"))), row("ProductId"), row("ProductName"), row("CustomerId"), row("CustomerName"),
+                                     row("Storage"), row("Operator"), row("IdScale"), row("IdPlatform"), row("AlibiMemory")))
         Finally
             Settings(Sub(f) f.CmbRemoteTransaction.SelectedIndex = 0)
         End Try

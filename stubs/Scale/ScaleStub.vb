@@ -11,6 +11,9 @@
 '   pmu X          the unit weight, g           stable 0|1   moving / stable
 '   platform N     the selected platform        quit         ends the program
 '   hold 0|1       1: stores are acknowledged but keep the progressive (a store the scale lost)
+'   store P C      a weighing stored with the scale's own key, with product P and customer C chosen
+'                  at the scale (their record numbers in the archives sent with WA and WC records);
+'                  refused ("?") unless stable with a net above 0, as P is
 ' Each command taken from the program (all but L) is written to standard output with its reply.
 '
 ' Messages end with EOT (04); a lone 04 is the program's keep-alive and gets no answer. Frames
@@ -25,7 +28,9 @@
 '   02 P 04          stores the weighing under the next progressive; ACK, NAK unless status S
 '                    and net above 0
 '   02 M 04          last stored weighing: 02 "M" platform net tare pmu pieces, spaces, "F" at
-'                    42, progressive at 43, 03 checksum 04
+'                    42, progressive at 43, 03 checksum 04; for one stored with "store": 02 "M"
+'                    platform, spaces, net(7) at 17, spaces, pieces(3) at 27, product(6) at 30,
+'                    customer(6) at 36, then "F" and the progressive as above
 '   SAMPLEI n, SAMPLEU n: sampling with n pieces; answers SAMPLER followed by the weight frame's
 '                    fields (platform at 8, status 9, net 10, tare 17, pmu 24, pieces 31|33)
 '   SAMPLEC n        confirm: answers SAMPLEB (busy)
@@ -55,6 +60,8 @@ Module ScaleStub
 
     ' Last stored weighing, answered to M
     Private lastPlatform As Integer = 1, lastNet As Decimal, lastTare As Decimal, lastPmu As Decimal, lastPieces As Long
+    ' Product and customer codes of a weighing stored at the scale itself; Nothing after a P
+    Private lastProduct As String, lastCustomer As String
 
     ' Sampling phase: N off, R ready (pieces on the scale), B busy, Y unit weight computed
     Private samplePhase As String = "N"
@@ -105,6 +112,8 @@ Module ScaleStub
                         Case "stable" : stable = (words(1) <> "0")
                         Case "platform" : platform = CInt(words(1))
                         Case "hold" : hold = (words(1) <> "0")
+                        Case "store"
+                            If Not Store(CInt(words(1)).ToString("000000"), CInt(words(2)).ToString("000000")) Then Console.WriteLine("? " & line)
                         Case Else : Console.WriteLine("? " & line)
                     End Select
                 End SyncLock
@@ -206,18 +215,14 @@ Module ScaleStub
                     reply = ACK & EOT
 
                 ElseIf body = "P" Then
-                    If Status() = "S" And gross - tare > 0 Then
-                        If Not hold Then progressive = progressive Mod 999999 + 1
-                        lastPlatform = platform
-                        lastNet = gross - tare
-                        lastTare = tare
-                        lastPmu = pmu
-                        lastPieces = Pieces(lastNet, pmu)
-                        reply = ACK & EOT
-                    End If
+                    If Store(Nothing, Nothing) Then reply = ACK & EOT
 
                 ElseIf body = "M" Then
                     Dim record As String = "M" & lastPlatform & Fields(lastNet, lastTare, lastPmu, lastPieces)
+                    If lastProduct IsNot Nothing Then
+                        record = "M" & lastPlatform & Space(14) & Number(lastNet, 7, decimals) & Space(3) &
+                            If(lastPieces > 999, "---", CStr(lastPieces).PadLeft(3)) & lastProduct & lastCustomer
+                    End If
                     reply = Frame(record.PadRight(41) & "F" & progressive.ToString("000000"))
 
                 ElseIf body.StartsWith("SAMPLE") And body.Length >= 7 Then
@@ -231,6 +236,21 @@ Module ScaleStub
             End Try
             Return Logged(body, reply)
         End SyncLock
+    End Function
+
+    ' Stores the weighing under the next progressive, as P does; product and customer are the codes
+    ' chosen at the scale, or Nothing.
+    Private Function Store(product As String, customer As String) As Boolean
+        If Status() <> "S" Or gross - tare <= 0 Then Return False
+        If Not hold Then progressive = progressive Mod 999999 + 1
+        lastPlatform = platform
+        lastNet = gross - tare
+        lastTare = tare
+        lastPmu = pmu
+        lastPieces = Pieces(lastNet, pmu)
+        lastProduct = product
+        lastCustomer = customer
+        Return True
     End Function
 
     Private Function Sampling(command As String, value As String) As String
