@@ -87,7 +87,7 @@ Partial Public Class FormMain
         Dim txt As String = GlobalMessages.Translate("Data/Ora : ") & vbTab & DataGridWeights(ColumnDateTime.Index, row).Value.ToString() & vbNewLine
         txt &= GlobalMessages.Translate("Tara :  ") & vbTab & vbTab & DataGridWeights(ColumnTare.Index, row).Value.ToString() & " kg" & vbNewLine
         txt &= GlobalMessages.Translate("Peso :  ") & vbTab & vbTab & DataGridWeights(ColumnWeight.Index, row).Value.ToString() & " kg" & vbNewLine
-        txt &= GlobalMessages.Translate("P.M.U. :  ") & vbTab & vbTab & DataGridWeights(ColumnWeight.Index, row).Value.ToString() & " g" & vbNewLine
+        txt &= GlobalMessages.Translate("P.M.U. :  ") & vbTab & vbTab & DataGridWeights(ColumnPmu.Index, row).Value.ToString() & " g" & vbNewLine
 
         txt &= GlobalMessages.Translate("N° Pezzi:") & vbTab & vbTab & DataGridWeights(ColumnPieces.Index, row).Value.ToString() & vbNewLine
 

@@ -71,7 +71,7 @@ Public Class MainWindowTests
     Private Sub AddWeighing(job As String, storage As Integer)
         Dim a As New TransactionsTableAdapter()
         AddRow(Of DataSetMain.TransactionsDataTable)(AddressOf a.Fill, AddressOf a.Update,
-            "DateTime", Now, "Weight", 1.0F, "Job", job, "Agency", main.Agency, "Storage", storage)
+            "DateTime", Now, "Weight", 1.0F, "Pmu", 2.5D, "Job", job, "Agency", main.Agency, "Storage", storage)
     End Sub
 
     ''' <summary>
@@ -396,6 +396,13 @@ Public Class MainWindowTests
         Assert.Equal("MW-B", main.LblJob.Text)
         Dim listed = Function() Ui.Run(Function() main.TransactionsBindingSource.Cast(Of DataRowView).Select(Function(r) r("Job").ToString()).ToArray())
         Assert.Equal({"MW-B"}, listed())
+        ' The details that the pointer on the weighing's info cell shows: its own unit weight.
+        Dim details As String = Ui.Run(Function()
+                                           GetType(DataGridView).GetMethod("OnCellMouseEnter", BindingFlags.NonPublic Or BindingFlags.Instance).
+                                               Invoke(main.DataGridWeights, {New DataGridViewCellEventArgs(main.ColumnInfo.Index, 0)})
+                                           Return main.DataGridWeights(main.ColumnInfo.Index, 0).ToolTipText
+                                       End Function)
+        Assert.Contains(GlobalMessages.Translate("P.M.U. :  ") & vbTab & vbTab & "2.5", details)
 
         Press(main.BtnDeselectJob)
         Assert.DoesNotContain("MW-B", listed())
