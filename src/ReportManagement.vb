@@ -842,9 +842,14 @@ Public Class ReportManagement
 
             ' se il file esiste già
             If My.Computer.FileSystem.FileExists(fileName) Then
-                My.Computer.FileSystem.DeleteFile(fileName,
-                                                  FileIO.UIOption.OnlyErrorDialogs,
-                                                  FileIO.RecycleOption.SendToRecycleBin)
+                ' Only Windows has the recycle bin; elsewhere (Mono) the delete with a UI option fails.
+                If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+                    My.Computer.FileSystem.DeleteFile(fileName,
+                                                      FileIO.UIOption.OnlyErrorDialogs,
+                                                      FileIO.RecycleOption.SendToRecycleBin)
+                Else
+                    My.Computer.FileSystem.DeleteFile(fileName)
+                End If
             End If
 
             ' The extension match is case-sensitive. Any other extension, including upper-case
