@@ -37,23 +37,25 @@ Public Class PrintingTests
         Return Sub() SetPrinting(main, found(0), found(1))
     End Function
 
-    ''' <summary>
-    ''' Stores the scale's weighing from the main window with the print button of its dialog, under
-    ''' an operator and a new job, deselected afterwards.
-    ''' </summary>
-    Private Shared Sub StoreWithPrint(main As FormMain)
+    ''' <summary>Runs work under an operator and a new job, deselected afterwards.</summary>
+    Private Shared Sub InNewJob(main As FormMain, work As Action)
         Ui.Run(Sub() main.SetOperator("Collaudo", Nothing, String.Empty, False))
         Ui.OnShown(Of FormJob)(Sub(f) f.BtnOk.PerformClick())
         Ui.Run(Sub() main.BtnNewJob.PerformClick())
         Try
-            Ui.OnShown(Of FormTransaction)(Sub(f) f.BtnPrint.PerformClick())
-            Ui.Run(Sub() main.BtnStore.PerformClick())
+            work()
         Finally
             Ui.Run(Sub()
                        main.BtnDeselectJob.PerformClick()
                        main.DeselectOperator()
                    End Sub)
         End Try
+    End Sub
+
+    ''' <summary>Stores the scale's weighing from the main window with the print button of its dialog.</summary>
+    Private Shared Sub StoreWithPrint(main As FormMain)
+        Ui.OnShown(Of FormTransaction)(Sub(f) f.BtnPrint.PerformClick())
+        Ui.Run(Sub() main.BtnStore.PerformClick())
     End Sub
 
     Private Shared Function Files(folder As String) As String()
@@ -161,7 +163,7 @@ Public Class PrintingTests
     Public Sub StoringWithPrintPrintsTheLabelToThePdfQueue()
         Dim main As FormMain = OpenMain()
         Dim before As String() = Files(PdfFolder)
-        StoreWithPrint(main)
+        InNewJob(main, Sub() StoreWithPrint(main))
         ' The label's page is the label size of the label settings (hundredths of an inch).
         Dim size As Size = Ui.Run(Function() Settings.LabelSize)
         If Settings.LabelLandscape Then size = New Size(size.Height, size.Width)
@@ -172,33 +174,29 @@ Public Class PrintingTests
     Public Sub EachStoreOfAJobIsKeptAndLabelledFromItsOwnRow()
         Dim main As FormMain = OpenMain()
         Dim restore As Action = SetPrinting(main, True, False)
-        Ui.Run(Sub() main.SetOperator("Collaudo", Nothing, String.Empty, False))
-        Ui.OnShown(Of FormJob)(Sub(f) f.BtnOk.PerformClick())
-        Ui.Run(Sub() main.BtnNewJob.PerformClick())
-        Dim job As String = Ui.Run(Function() main.OrderText)
+        Dim job As String = Nothing
         Dim before As String() = Files(SpoolFolder)
         Try
-            For Each gross As Decimal In {1.6D, 0.9D}
-                File.AppendAllText(Environment.GetEnvironmentVariable("SCALE_INPUT"), "gross " & gross.ToString(CultureInfo.InvariantCulture) & vbLf)
-                Assert.True(Ui.WaitFor(Function() main.CurrentNet = gross AndAlso main.CurrentStable))
-                Ui.OnShown(Of FormTransaction)(Sub(f) f.BtnPrint.PerformClick())
-                Ui.Run(Sub() main.BtnStore.PerformClick())
-            Next
-            ' Both rows are in the database and in the job's list, and each label shows its own net.
+            InNewJob(main, Sub()
+                               job = Ui.Run(Function() main.OrderText)
+                               For Each gross As Decimal In {1.6D, 0.9D}
+                                   File.AppendAllText(Environment.GetEnvironmentVariable("SCALE_INPUT"), "gross " & gross.ToString(CultureInfo.InvariantCulture) & vbLf)
+                                   Assert.True(Ui.WaitFor(Function() main.CurrentNet = gross AndAlso main.CurrentStable))
+                                   StoreWithPrint(main)
+                               Next
+                               ' Both weighings are in the job's list.
+                               Assert.Equal(2, Ui.Run(Function() main.TransactionsBindingSource.Count))
+                           End Sub)
+            ' Both rows are in the database, and each label shows its own net.
             Dim rows As New DataSetMain.TransactionsDataTable()
             Call New TransactionsTableAdapter().Fill(rows)
             Assert.Equal({1.6D, 0.9D}, rows.Select("Job = '" & job & "'", "ID").Select(Function(r) CDec(CSng(r("Weight")))))
-            Assert.Equal(2, Ui.Run(Function() main.TransactionsBindingSource.Count))
             Dim labels As String() = NewFiles(SpoolFolder, before, 2).Select(Function(f) File.ReadAllText(f)).ToArray()
             Assert.Equal(2, labels.Length)
             Assert.Contains("""Netto " & 1.6D.ToString() & " kg""", labels(0))
             Assert.Contains("""Netto " & 0.9D.ToString() & " kg""", labels(1))
         Finally
             File.AppendAllText(Environment.GetEnvironmentVariable("SCALE_INPUT"), "gross 1.25" & vbLf)
-            Ui.Run(Sub()
-                       main.BtnDeselectJob.PerformClick()
-                       main.DeselectOperator()
-                   End Sub)
             restore()
         End Try
     End Sub
@@ -216,7 +214,7 @@ Public Class PrintingTests
                                           f.NumCopies.Value = 2
                                           f.BtnOk.PerformClick()
                                       End Sub)
-            StoreWithPrint(main)
+            InNewJob(main, Sub() StoreWithPrint(main))
             Dim jobs As String() = NewFiles(SpoolFolder, before, 2)
             Assert.Equal(2, jobs.Length)
             Dim label As String = File.ReadAllText(jobs(0))
@@ -326,7 +324,7 @@ Public Class PrintingTests
         ' As when the label printer was removed after the program set it up.
         Ui.Run(Sub() GetType(FormMain).GetField("printerLabel", Flags).SetValue(main, "PCCount-removed"))
         Try
-            StoreWithPrint(main)
+            InNewJob(main, Sub() StoreWithPrint(main))
             Assert.Equal(Ui.Run(Function() GlobalMessages.Translate("Stampante non presente...")), Ui.Run(Function() main.LblMessage.Text))
         Finally
             restore()
