@@ -34,11 +34,7 @@ dotnet build stubs/Scale -nologo -v q -clp:ErrorsOnly
 case "${1:-}" in
   test)
     dotnet build tests -nologo -v q -clp:ErrorsOnly
-    work=$(mktemp -d)
-    start_stubs "$work"
     start_cups
-    # The spooler stand-in's raw jobs (direct-mode labels) stay with this run.
-    export WINSPOOL_SPOOL_DIR="$work/spool"
     # The runner sits beside the tests, so that the program finds its files beside the entry assembly.
     cp -n ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* tests/bin/Debug/net48/
     cp tests/bin/Debug/net48/PCCount.Tests.dll.config tests/bin/Debug/net48/xunit.console.exe.config
@@ -46,11 +42,16 @@ case "${1:-}" in
     # The shared settings file names its table after the entry assembly, here the runner.
     sed 's/PCCount/xunit.console/g' src/Settings.config > tests/bin/Debug/net48/Settings.config
     # Mono's native drawing code has been seen to crash now and then: a run that ends without its
-    # results is run once more.
+    # results is run once more, against fresh stand-ins (the tests expect an empty database).
     for attempt in 1 2; do
+      work=$(mktemp -d)
+      start_stubs "$work"
+      # The spooler stand-in's raw jobs (direct-mode labels) stay with this run.
+      export WINSPOOL_SPOOL_DIR="$work/spool"
       (cd tests/bin/Debug/net48 && HOME="$work" MONO_DEBUG=no-gdb-backtrace on_display timeout 1200 mono xunit.console.exe PCCount.Tests.dll -noshadow -parallel none -appdomains denied -xml "$work/results.xml") || true
       [ -f "$work/results.xml" ] && break
       echo "the test run ended without its results; running it again" >&2
+      pkill -P $$ || true; wait || true
     done
     # The results file decides: Mono may abort at exit while the program's threads still run.
     python3 - "$work/results.xml" <<'PY'
