@@ -186,7 +186,12 @@ Public Class FormOperators
                         ' Under Mono the image is written by libgdiplus, which takes "\" literally (no MONO_IOMAP).
                         bitmap.Save(fullPath.Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
                     ElseIf imageOperator.Tag.ToString = IMAGE_DEFAULT AndAlso My.Computer.FileSystem.FileExists(fullPath) Then
-                        My.Computer.FileSystem.DeleteFile(fullPath, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                        ' Elsewhere than on Windows (Mono) the delete with a UI option fails.
+                        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+                            My.Computer.FileSystem.DeleteFile(fullPath, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                        Else
+                            My.Computer.FileSystem.DeleteFile(fullPath)
+                        End If
                     End If
                 End If
             Next

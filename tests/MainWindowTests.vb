@@ -264,7 +264,7 @@ Public Class MainWindowTests
         Assert.Equal({"Carla N", "Dario"}, listed.OrderBy(Function(t) t).ToArray())
         Assert.Equal(Color.Red.ToArgb(), shownColor.ToArgb())
 
-        ' Then: Carla gets another alias and the administrator role, Dario goes.
+        ' Then: Carla gets another alias, the administrator role and her default picture back; Dario goes.
         Answer(Of FormLogin)(Sub(f)
                                  f.BtnModify.PerformClick()
                                  f.BtnCancel.PerformClick()
@@ -276,15 +276,18 @@ Public Class MainWindowTests
                                      f.BtnDelete.PerformClick()
                                      f.BtnConfirmDelete.PerformClick()
                                      f.BtnOk.PerformClick()
+                                     Assert.Equal(String.Empty, f.LblMessage.Text)
                                  End Sub)
         Answer(Of FormOperator)(Sub(f)
                                     f.TxbAlias.Text = "Carla M"
                                     f.ChbAdmin.Checked = True
+                                    Click(f.LblDefaultImage)
                                     f.BtnOk.PerformClick()
                                 End Sub)
         Press(main.BtnOperator)
         stored = Operators(ws)
         Assert.Equal({"Carla M|True|p1"}, stored.Select(Function(r) r("Alias").ToString() & "|" & r("Admin").ToString() & "|" & r("Password").ToString()))
+        Assert.False(IO.File.Exists(file))
     End Sub
 
     <Fact>
