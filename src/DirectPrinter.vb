@@ -120,10 +120,10 @@ Public Class DirectPrinter
             fi = New FileInfo(filePath)
             ' Get the name to uniquely identify the transmission
             ' to the printer.
-            Dim docName As String = fi.Name.Replace(fi.Extension, String.Empty)
+            Dim docName As String = Path.GetFileNameWithoutExtension(fi.Name)
 
             ' Create a FileStream to open and traverse the file
-            Dim fs As New FileStream(filePath, FileMode.Open)
+            Dim fs As New FileStream(filePath, FileMode.Open, FileAccess.Read)
             ' Create a BinaryReader on the file stream to easy read the bytes.
             Dim br As New BinaryReader(fs)
             ' Create a byte array to hold the bytes.
@@ -156,8 +156,8 @@ Public Class DirectPrinter
         Dim pBytes As IntPtr
         Dim dwCount As Int32
 
-        ' How many characters are in the string?
-        dwCount = strToPrint.Length()
+        ' How many bytes does the string take in the system ANSI code page?
+        dwCount = System.Text.Encoding.Default.GetByteCount(strToPrint)
         ' Assume that the printer is expecting ANSI text, and then convert
         ' the string to ANSI text.
         pBytes = Marshal.StringToCoTaskMemAnsi(strToPrint)
