@@ -106,6 +106,12 @@ Public Class FormCustomers
         ' customer/supplier and search conditions.
         FillRecords()
         SetArchiveMode()
+        If openId > 0 Then
+            Dim index As Integer = CurrentBindingSource.Find("ID", openId)
+            If index >= 0 Then
+                CurrentBindingSource.Position = index
+            End If
+        End If
 
         ' With an empty list, focus goes to the free-text field, which is the only way to confirm
         ' a selection.
@@ -566,8 +572,8 @@ Public Class FormCustomers
         Me.Cursor = Cursors.WaitCursor
 
         UpdateRecords()
-        Me.notSaved = False
-        Me.BtnSave.Enabled = False
+        Me.notSaved = Me.DataSetMain.Customers.GetChanges() IsNot Nothing
+        Me.BtnSave.Enabled = Me.notSaved
 
         Me.Cursor = Cursors.Default
     End Sub
