@@ -41,7 +41,7 @@ Public Class FormDbSync
         If LblMinutes1.Text <> "0" Then
             LblMinutes1.Visible = True
             LblDescrMinutes1.Visible = True
-            LblDescrAndSeconds1.Visible = True
+            LblDescrAndSeconds1.Visible = (LblHours1.Text = "0")
         Else
             LblMinutes1.Visible = False
             LblDescrMinutes1.Visible = False
@@ -50,7 +50,7 @@ Public Class FormDbSync
         If LblMinutes2.Text <> "0" Then
             LblMinutes2.Visible = True
             LblDescrMinutes2.Visible = True
-            LblDescrAndSeconds2.Visible = True
+            LblDescrAndSeconds2.Visible = (LblHours2.Text = "0")
         Else
             LblMinutes2.Visible = False
             LblDescrMinutes2.Visible = False
