@@ -27,11 +27,12 @@ Public Class FormJob
 
         ' Carico gli ordini presenti e filtro
         Try
-            ' Any load or filter error is swallowed. The list then stays empty, and SetStorageMode
-            ' is skipped, so no job number is proposed.
+            ' Any load or filter error is shown to the user. The list then stays empty, and
+            ' SetStorageMode is skipped, so no job number is proposed.
             Me.TransactionsTableAdapter.FillJobs(Me.DataSetMain.Transactions)
             Me.SetStorageMode(Me.currentStorage)
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
         ' Nuovo ordine: mostro il pannello di inserimento
@@ -130,7 +131,7 @@ Public Class FormJob
             End While
             ' Non-numeric text typed by the user is kept. Empty text, or a number other than the
             ' free one, is replaced.
-            If Me.TxbJob.Text = String.Empty OrElse (IsNumeric(Me.TxbJob.Text) AndAlso CInt(Me.TxbJob.Text) <> maxValue) Then
+            If Me.TxbJob.Text = String.Empty OrElse (IsNumeric(Me.TxbJob.Text) AndAlso Math.Round(CDbl(Me.TxbJob.Text)) <> maxValue) Then
                 Me.TxbJob.Text = maxValue.ToString()
             End If
 
