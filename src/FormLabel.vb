@@ -130,10 +130,13 @@ Public Class FormLabel
         Bar.Y = heightBarcode + 20
         Bar.ShowText = showText
 
-        Dim full As Bitmap = New Bitmap(Bar.drawBarcode())
-        Dim partB As Rectangle = New Rectangle(0, 20, full.Width, full.Height - 20)
+        Using rendered As System.Drawing.Image = Bar.drawBarcode()
+            Using full As Bitmap = New Bitmap(rendered)
+                Dim partB As Rectangle = New Rectangle(0, 20, full.Width, full.Height - 20)
 
-        Return CopyBitmapSection(full, partB)
+                Return CopyBitmapSection(full, partB)
+            End Using
+        End Using
     End Function
 
     Function CopyBitmapSection(ByVal source As Bitmap, ByVal part As Rectangle) As Bitmap
