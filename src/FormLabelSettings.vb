@@ -392,10 +392,10 @@ Public Class FormLabelSettings
                 PnlPreview.Size = New Size(Convert.ToInt32(previewWidth), Convert.ToInt32(previewHeight))
 
                 'Set preview margins proportional to page margin
-                Dim marginLeft As Decimal = Math.Round((previewWidth * pageMargins.Left) / pageSize.Width, 0)
-                Dim marginRight As Decimal = Math.Round((previewWidth * pageMargins.Right) / pageSize.Width, 0)
-                Dim marginTop As Decimal = Math.Round((previewHeight * pageMargins.Top) / pageSize.Height, 0)
-                Dim marginBottom As Decimal = Math.Round((previewHeight * pageMargins.Bottom) / pageSize.Height, 0)
+                Dim marginLeft As Decimal = Math.Round((previewWidth * pageMargins.Left) / If(pageLandscape, pageSize.Height, pageSize.Width), 0)
+                Dim marginRight As Decimal = Math.Round((previewWidth * pageMargins.Right) / If(pageLandscape, pageSize.Height, pageSize.Width), 0)
+                Dim marginTop As Decimal = Math.Round((previewHeight * pageMargins.Top) / If(pageLandscape, pageSize.Width, pageSize.Height), 0)
+                Dim marginBottom As Decimal = Math.Round((previewHeight * pageMargins.Bottom) / If(pageLandscape, pageSize.Width, pageSize.Height), 0)
                 ' Margins scale by the same factor as the panel: 100 hundredths on a page 1000
                 ' wide in a 200 pixel preview give 20 pixels of padding.
                 PnlPreview.Padding = New Padding(Convert.ToInt32(marginLeft), Convert.ToInt32(marginTop), Convert.ToInt32(marginRight), Convert.ToInt32(marginBottom))
