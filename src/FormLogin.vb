@@ -123,7 +123,7 @@ Public Class FormLogin
             OperatorsTableAdapter.Fill(DataSetMain.Operators)
         Catch
             If OperatorsBindingSource.Count = 0 Then
-                Me.Dispose()
+                Me.DialogResult = DialogResult.Cancel
                 Exit Sub
             End If
         End Try
@@ -154,11 +154,13 @@ Public Class FormLogin
                 Name = Name.TrimStart(" ").TrimEnd(" ")
                 Dim UserImageName As String = AppDir & "\" & ID & ".png"
                 If (AppDir <> String.Empty) AndAlso My.Computer.FileSystem.FileExists(UserImageName) Then
-                    Dim BmpStream As New StreamReader(UserImageName)
-                    Dim Bmp As New Bitmap(BmpStream.BaseStream)
-                    ImageListSmall.Images.Add(ID, Bmp)
-                    ImageListLarge.Images.Add(ID, Bmp)
-                    BmpStream.Close()
+                    Using BmpStream As New StreamReader(UserImageName)
+                        Using SourceBmp As New Bitmap(BmpStream.BaseStream)
+                            Dim Bmp As New Bitmap(SourceBmp)
+                            ImageListSmall.Images.Add(ID, Bmp)
+                            ImageListLarge.Images.Add(ID, Bmp)
+                        End Using
+                    End Using
                 Else
                     Dim Bmp As New Bitmap(My.Resources.UserDefault)
                     ImageListSmall.Images.Add(ID, Bmp)
@@ -211,10 +213,11 @@ Public Class FormLogin
             Dim AppDir As String = ApplicationDirectory(5)
             Dim UserImageName As String = AppDir & "\" & SelectedItem.ImageKey & ".png"
             If (AppDir <> String.Empty) AndAlso My.Computer.FileSystem.FileExists(UserImageName) Then
-                Dim BmpStream As New StreamReader(UserImageName)
-                Dim Bmp As New Bitmap(BmpStream.BaseStream)
-                PicOperator.Image = Bmp
-                BmpStream.Close()
+                Using BmpStream As New StreamReader(UserImageName)
+                    Using SourceBmp As New Bitmap(BmpStream.BaseStream)
+                        PicOperator.Image = New Bitmap(SourceBmp)
+                    End Using
+                End Using
             Else
                 PicOperator.Image = My.Resources.UserDefault
             End If
@@ -348,7 +351,7 @@ Public Class FormLogin
         Dim NewFilter As String = "(" & WorkStationFilter & ")"
         Dim CriteriaToSearch As String = TxbSearch.Text.TrimStart(" ").TrimEnd(" ")
         If CriteriaToSearch <> String.Empty Then
-            Dim SafeCriteria As String = CriteriaToSearch.Replace("'", "''")
+            Dim SafeCriteria As String = System.Text.RegularExpressions.Regex.Replace(CriteriaToSearch, "[\[\]\*%]", "[$0]").Replace("'", "''")
             NewFilter &= " AND " &
                     "(" &
                         "(Alias LIKE '" & SafeCriteria & "%')" & " OR " &
