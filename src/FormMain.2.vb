@@ -763,8 +763,9 @@ Partial Public Class FormMain
             ' An image that fails to decode leaves the logo unchanged and only shows a message.
             Using imageStream As New IO.MemoryStream(dbImage, 0, dbImage.Length)
                 Try
-                    Dim bitmapImage As System.Drawing.Image = New Bitmap(imageStream)
-                    lastProduct.logo = bitmapImage
+                    Using bitmapImage As System.Drawing.Image = New Bitmap(imageStream)
+                        lastProduct.logo = New Bitmap(bitmapImage)
+                    End Using
                 Catch ex As Exception
                     ShowMessage(ex.Message, True, 3000, False)
                 End Try
@@ -989,6 +990,7 @@ Partial Public Class FormMain
                 Dim drv As DataRowView = My.Forms.FormProducts.LoadProduct(lastPackage.productId)
                 If drv IsNot Nothing Then
                     ' Set the current product
+                    DeselectProduct()
                     SetProduct(drv)
                     UpdateProductControls()
                 End If
