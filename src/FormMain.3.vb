@@ -1,21 +1,27 @@
 Partial Public Class FormMain
     Inherits Form
 
+    Private resizeFontBold As Font
+    Private resizeFontRegular As Font
+    Private resizeFontProduct As Font
+    Private weightsGridFont As Font
+
 #Region "Private Methods"
 
     Private Sub SelectDdt()
-        Dim frmBatch As New FormBatch
-        frmBatch.TxbBatch.Text = lastDdt
-        ' Places the dialog under BtnDdt. X is the button's left screen edge plus half its width
-        ' minus a third of the dialog's width, and Y is the button's bottom screen edge.
-        frmBatch.Location = New Point(Screen.FromControl(Me).Bounds.Left - Me.BtnDdt.PointToClient(Screen.FromControl(Me).Bounds.Location).X + CInt(Me.BtnDdt.Width / 2) - CInt(frmBatch.Width / 3), Screen.FromControl(Me).Bounds.Top - Me.BtnDdt.PointToClient(Screen.FromControl(Me).Bounds.Location).Y + BtnDdt.Height)
-        frmBatch.ShowDialog()
-        If frmBatch.DialogResult = Windows.Forms.DialogResult.OK Then
-            ' Only spaces are trimmed; tabs and other whitespace are kept.
-            lastDdt = frmBatch.TxbBatch.Text.TrimStart(Chr(32)).TrimEnd(Chr(32))
-            UpdateJobControls()
-            Return
-        End If
+        Using frmBatch As New FormBatch
+            frmBatch.TxbBatch.Text = lastDdt
+            ' Places the dialog under BtnDdt. X is the button's left screen edge plus half its width
+            ' minus a third of the dialog's width, and Y is the button's bottom screen edge.
+            frmBatch.Location = New Point(Screen.FromControl(Me).Bounds.Left - Me.BtnDdt.PointToClient(Screen.FromControl(Me).Bounds.Location).X + CInt(Me.BtnDdt.Width / 2) - CInt(frmBatch.Width / 3), Screen.FromControl(Me).Bounds.Top - Me.BtnDdt.PointToClient(Screen.FromControl(Me).Bounds.Location).Y + BtnDdt.Height)
+            frmBatch.ShowDialog()
+            If frmBatch.DialogResult = Windows.Forms.DialogResult.OK Then
+                ' Only spaces are trimmed; tabs and other whitespace are kept.
+                lastDdt = frmBatch.TxbBatch.Text.TrimStart(Chr(32)).TrimEnd(Chr(32))
+                UpdateJobControls()
+                Return
+            End If
+        End Using
     End Sub
 
     Public Sub SynchronizeDatabase()
@@ -335,15 +341,24 @@ Partial Public Class FormMain
         ' Fonts scale with the digit width. At 68 px wide, zero, product button, tare and PMU get
         ' 20 pt and the product label gets 17 pt.
         Dim fontSize As Single = PicDigit8.Width / 3.4
+        Dim oldFonts() As Font = {resizeFontBold, resizeFontRegular, resizeFontProduct}
         Dim f As New Font("Arial", fontSize, FontStyle.Bold)
         TlpZero.Font = f
         BtnProduct.Font = f
+        resizeFontBold = f
         f = New Font("Arial", fontSize, FontStyle.Regular)
         TlpTare.Font = f
         TlpPmu.Font = f
+        resizeFontRegular = f
         fontSize = PicDigit8.Width / 4
         f = New Font("Arial", fontSize, FontStyle.Bold)
         LblProduct.Font = f
+        resizeFontProduct = f
+        ' A control keeps its font when the new one is equal to it, so only the fonts no longer
+        ' in use are disposed.
+        For Each oldFont As Font In oldFonts
+            If oldFont IsNot Nothing AndAlso Not {TlpZero.Font, BtnProduct.Font, TlpTare.Font, TlpPmu.Font, LblProduct.Font}.Contains(oldFont) Then oldFont.Dispose()
+        Next
 
         ' The row height fits 15 rows in the left panel. For example, 600 px gives 40 px rows, and
         ' the info column is made square.
@@ -385,11 +400,15 @@ Partial Public Class FormMain
         ' or less. The measured pixel height is reused as the new font size.
         While fontWidth * 50 > DataGridWeights.Width And fontHeight > 10
             fontHeight -= 1
+            f.Dispose()
             f = New Font("Arial", fontHeight, FontStyle.Regular)
             fontWidth = e.Graphics.MeasureString("0", f).Width
         End While
 
         DataGridWeights.DefaultCellStyle.Font = f
+        If weightsGridFont IsNot Nothing AndAlso weightsGridFont IsNot DataGridWeights.DefaultCellStyle.Font Then weightsGridFont.Dispose()
+        weightsGridFont = DataGridWeights.DefaultCellStyle.Font
+        If f IsNot weightsGridFont Then f.Dispose()
     End Sub
 
     Private Sub BtnSample_Click(sender As Object, e As EventArgs) Handles BtnSample.Click
