@@ -73,7 +73,7 @@ Partial Public Class FormMain
         ' into points and spaces removed.
         If (IsNumeric(value)) Then
             'visualizza un dato numerico
-            value = data.Replace(".", currentSeparator)
+            value = value.Replace(".", currentSeparator)
             Dim valueNumeric As Decimal = CType(value, Decimal)
 
             'numero decimali separatore virgola
@@ -667,6 +667,8 @@ Partial Public Class FormMain
 
         End If
 
+        FormNewAccount.Dispose()
+
     End Sub
 
     Public Sub SetOperator(name As String, picture As Image, password As String, admin As Boolean)
@@ -750,7 +752,7 @@ Partial Public Class FormMain
         serialPort2.EndOfString = CChar(Chr(4))
 
         ' WriteValue swaps this separator to and from "." when formatting readings.
-        currentSeparator = My.Application.UICulture.NumberFormat.CurrencyDecimalSeparator
+        currentSeparator = Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator
 
         'Azzera lo stato della connessione
         For ct = 0 To numScales - 1
