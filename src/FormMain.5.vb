@@ -347,7 +347,7 @@ Partial Public Class FormMain
                         If scaleSampleStatus = 0 Or scaleSampleStatus = 3 Then commandStatus(scale) = 0
                 End Select
 
-                If data.Contains("SAMPLER") And data.Length > 16 Then
+                If data.Contains("SAMPLER") And data.Length > If(scaleModel(scale) = MODEL.LA, 42, 36) Then
                     Dim tmpPlatform As String = data.Substring(8, 1)
                     If IsNumeric(tmpPlatform) Then
                         currentPlatform = tmpPlatform
