@@ -60,9 +60,11 @@ Partial Public Class FormMain
                     ' built-in DefaultLogo, and a read error is logged.
                     If My.Computer.FileSystem.FileExists(ApplicationDirectory(2) & "\Logo.png") Then
                         Try
-                            Dim objStreamReader = New StreamReader(ApplicationDirectory(2) & "\Logo.png")
-                            printerLogo = New Bitmap(objStreamReader.BaseStream)
-                            objStreamReader.Dispose()
+                            Using objStreamReader = New StreamReader(ApplicationDirectory(2) & "\Logo.png")
+                                Using loadedLogo As New Bitmap(objStreamReader.BaseStream)
+                                    printerLogo = New Bitmap(loadedLogo)
+                                End Using
+                            End Using
                         Catch ex As Exception
                             ' File can not be opened
                             printerLogo = My.Resources.DefaultLogo
@@ -232,7 +234,9 @@ Partial Public Class FormMain
                                 GC.Collect() : GC.WaitForPendingFinalizers()
                                 Dim bits As Byte() = CType(f("Image"), Byte())
                                 Dim memStream As New MemoryStream(bits)
-                                productPicture = New Bitmap(CType(memStream, Stream))
+                                Using loadedPicture As New Bitmap(CType(memStream, Stream))
+                                    productPicture = New Bitmap(loadedPicture)
+                                End Using
                                 memStream.Dispose()
                             Catch
                             End Try
@@ -382,7 +386,7 @@ Partial Public Class FormMain
                 ' ******************************************************************************************************************
                 ' apro file
                 ' ******************************************************************************************************************
-                Dim fs As New FileStream(printFormatFile, FileMode.Open)
+                Dim fs As New FileStream(printFormatFile, FileMode.Open, FileAccess.Read)
                 Dim br As New BinaryReader(CType(fs, Stream))
                 Dim data(CInt(fs.Length)) As Byte
                 data = br.ReadBytes(CInt(fs.Length))
