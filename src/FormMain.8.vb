@@ -173,7 +173,7 @@ Partial Public Class FormMain
         decimalStep = 1 / (10 ^ 6)
         formNumeric.NumValue.Increment = decimalStep
         formNumeric.NumValue.Value = scalePmu
-        formNumeric.Location = New Point(Screen.FromControl(Me).Bounds.Left - (BtnPmu.PointToClient(Screen.FromControl(Me).Bounds.Location).X) + CInt(BtnTare.Width / 4 * 3) - CInt(formNumeric.Width / 3), _
+        formNumeric.Location = New Point(Screen.FromControl(Me).Bounds.Left - (BtnPmu.PointToClient(Screen.FromControl(Me).Bounds.Location).X) + CInt(BtnPmu.Width / 4 * 3) - CInt(formNumeric.Width / 3), _
                                          Screen.FromControl(Me).Bounds.Top - (BtnPmu.PointToClient(Screen.FromControl(Me).Bounds.Location).Y) - formNumeric.Height)
         formNumeric.ShowDialog()
         If formNumeric.DialogResult = Windows.Forms.DialogResult.OK Then SetPmu(formNumeric.NumValue.Value)
