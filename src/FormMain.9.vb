@@ -116,8 +116,7 @@ Partial Public Class FormMain
 
             ' A number is read as a 1-based position, so "3" selects Position 2. Numbers out of
             ' range fall through to the text search.
-            If IsNumeric(_filter) Then
-                index = CInt(_filter)
+            If IsNumeric(_filter) AndAlso Integer.TryParse(_filter, index) Then
 
                 If index > 0 And index <= TransactionsBindingSource.Count Then
                     TransactionsBindingSource.Position = index - 1
@@ -152,8 +151,9 @@ Partial Public Class FormMain
 
 #End Region
     Private Sub IconBar_Click(sender As Object, e As EventArgs) Handles IconBar.Click
-        Dim about As New FormAbout
-        about.ShowDialog()
+        Using about As New FormAbout
+            about.ShowDialog()
+        End Using
     End Sub
 
     Private Sub CoffeeTime()
@@ -162,11 +162,12 @@ Partial Public Class FormMain
         If currentOperator.name <> GlobalMessages.Translate("<nessuno>") Then
             DeselectOperator()
 
-            Dim coffee As New FormCoffee With {
+            Using coffee As New FormCoffee With {
                     .Size = Size,
                     .Location = Location
                 }
-            coffee.ShowDialog()
+                coffee.ShowDialog()
+            End Using
         Else
             ShowMessage(GlobalMessages.Translate("Operazione impossibile! Selezionare l'operatore..."), True, 5000, True)
         End If
