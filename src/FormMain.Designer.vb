@@ -1216,7 +1216,7 @@ Partial Class FormMain
         'TlpNavigator
         '
         resources.ApplyResources(Me.TlpNavigator, "TlpNavigator")
-        Me.TlpNavigator.Controls.Add(Me.BtnPrintFormat, WAIT_SAMPLE, 0)
+        Me.TlpNavigator.Controls.Add(Me.BtnPrintFormat, 10, 0)
         Me.TlpNavigator.Controls.Add(Me.BtnRefresh, 4, 0)
         Me.TlpNavigator.Controls.Add(Me.PnlSeparator1, 3, 0)
         Me.TlpNavigator.Controls.Add(Me.BtnDeleteWeight, 6, 0)
