@@ -238,15 +238,19 @@ Public Class FormOperator
     Private Sub OpenFileImage_FileOk(sender As Object, e As ComponentModel.CancelEventArgs) Handles OpenFileImage.FileOk
         ' imposta l'immagine scelta
         Try
-            Dim readerImage As StreamReader = New StreamReader(OpenFileImage.FileName)
-            Dim newImage As Image
-            ' If the file is not a loadable image, the exception is swallowed. The current
-            ' picture, its tag and the reset link stay unchanged.
-            Dim myBitmap As Bitmap = New Bitmap(readerImage.BaseStream)
-            newImage = CType(myBitmap, Image)
+            Using readerImage As StreamReader = New StreamReader(OpenFileImage.FileName)
+                Dim newImage As Image
+                ' If the file is not a loadable image, the exception is swallowed. The current
+                ' picture, its tag and the reset link stay unchanged.
+                Dim myBitmap As Bitmap
+                Using streamBitmap As Bitmap = New Bitmap(readerImage.BaseStream)
+                    myBitmap = New Bitmap(streamBitmap)
+                End Using
+                newImage = CType(myBitmap, Image)
 
-            PicOperator.Image = newImage
-            readerImage.Close()
+                PicOperator.Image = newImage
+                readerImage.Close()
+            End Using
             ' The tag marks the picture as newly chosen, so the caller can tell it apart from the
             ' default one.
             PicOperator.Image.Tag = IMAGE_NEW
