@@ -311,6 +311,8 @@ Public Class FormPackage
                     End If
                 End If
             End If
+
+            formProduct.Dispose() 'Rilascia la form articoli
         Else
             idProduct = 0
             TxbProduct.Text = GlobalMessages.Translate("<nessuno>")
