@@ -640,8 +640,10 @@ Public Class FormPackages
         ' UpdateRecords.
         Me.Cursor = Cursors.WaitCursor
         UpdateRecords()
-        notSaved = False
-        BtnSave.Enabled = False
+        If DataSetMain.Packages.GetChanges() Is Nothing Then
+            notSaved = False
+            BtnSave.Enabled = False
+        End If
         Me.Cursor = Cursors.Default
     End Sub
     'impostazione del filto di ricerca alla barra di ricerca
