@@ -663,6 +663,7 @@ Partial Public Class FormSettings
 
         Dim c As Integer = 0
         Dim i As Integer = 0
+        Dim g As Integer = 0
 
         ' c counts the digits in the current group and i counts the dots seen so far.
         For idx As Integer = 0 To ip.Length - 1
@@ -671,11 +672,16 @@ Partial Public Class FormSettings
                 If c > 3 Then
                     Return False
                 End If
+                g = g * 10 + CInt(Char.GetNumericValue(ip.Chars(idx)))
+                If g > 255 Then
+                    Return False
+                End If
             ElseIf ip.Chars(idx) = "." Then
                 If c = 0 Then
                     Return False
                 Else
                     c = 0
+                    g = 0
                     i += 1
                 End If
             Else
@@ -749,7 +755,7 @@ Partial Public Class FormSettings
                     Dim dbManager As New DatabaseManager()
                     For Each s As String In dbManager.SQLServerList
 
-                        CmbRemoteDatabaseServer.Items.Add(s)
+                        If Not CmbRemoteDatabaseServer.Items.Contains(s) Then CmbRemoteDatabaseServer.Items.Add(s)
 
                     Next
 
@@ -771,7 +777,7 @@ Partial Public Class FormSettings
 
             ' The dialog is made transparent while the external tool runs.
             Opacity = 0.0
-            Dim p As Process
+            Dim p As Process = Nothing
             Try
                 ' Starts the tool with its own arguments and blocks the UI thread until it exits:
                 ' first one second, then a poll every 500 ms.
@@ -784,6 +790,8 @@ Partial Public Class FormSettings
                 ' it, so NeedDBUpdate stays False.
                 Me.syncStarted = True
             Catch
+            Finally
+                If p IsNot Nothing Then p.Dispose()
             End Try
 
             Opacity = 1.0
@@ -841,9 +849,12 @@ Partial Public Class FormSettings
 
         Try
             ' A failure to read or decode the image is logged and the previous logo is kept.
-            Dim stream = New StreamReader(OpenFileImage.FileName)
-            logo = New Bitmap(stream.BaseStream)
-            stream.Close()
+            Using stream = New StreamReader(OpenFileImage.FileName)
+                Using img As New Bitmap(stream.BaseStream)
+                    logo = New Bitmap(img)
+                End Using
+                stream.Close()
+            End Using
         Catch ex As Exception
             WriteLog(ex)
         End Try
