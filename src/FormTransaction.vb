@@ -388,7 +388,7 @@ Public Class FormTransaction
                 LblCustomerAddress.Text = s.Item("Address").ToString
                 LblCustomerCity.Text = s.Item("City").ToString
             Else
-                LblCustomerName.Text = fMain.CustomerText
+                LblCustomerName.Text = fMain.SupplierText
                 LblCustomerAddress.Text = String.Empty
                 LblCustomerCity.Text = String.Empty
             End If
@@ -641,8 +641,8 @@ Public Class FormTransaction
         ' Scale mode mirrors the main form's live readings each tick; manual values change only
         ' through EditValue.
         If manualTransaction = False Then
-            LblTare.Text = Convert.ToDouble(fMain.CurrentTare).ToString & umText
-            LblWeight.Text = Convert.ToDouble(fMain.CurrentNet).ToString & umText
+            LblTare.Text = Convert.ToDouble(fMain.CurrentTare * multipler).ToString & umText
+            LblWeight.Text = Convert.ToDouble(fMain.CurrentNet * multipler).ToString & umText
             LblPmu.Text = Convert.ToDouble(fMain.CurrentPmu).ToString & " g"
             LblPieces.Text = fMain.CurrentPieces.ToString
         End If
@@ -799,6 +799,7 @@ Public Class FormTransaction
                     End If
                 End If
         End Select
+        fInputValue.Dispose()
     End Sub
 
 End Class
