@@ -35,6 +35,7 @@ Public Class FormTransactions
     End Enum
 
     Private showItem As New List(Of Boolean)
+    Private totalRows As New List(Of Object())  'Valori peso/pezzi per il calcolo del totale
 
     ''' <summary>
     ''' showItem indexes follow a fixed order that differs from the grid's column order: the code
@@ -247,6 +248,7 @@ Public Class FormTransactions
         frm = fieldsForm
         frm.ShowDialog()
         showItem = frm.EnabledItems
+        fieldsForm.Dispose()
         'Salva impostazioni
         For i As Integer = 0 To 19
             If i >= My.Settings.ShowItem_Local.Count Then My.Settings.ShowItem_Local.Add("True")
@@ -297,6 +299,10 @@ Public Class FormTransactions
         Do While BackWorkerTotal.IsBusy
             Application.DoEvents()
         Loop
+        totalRows = New List(Of Object())
+        For Each myRecord As DataRowView In TransactionsBindingSource
+            totalRows.Add(New Object() {myRecord.Item("Weight"), myRecord.Item("Pieces")})
+        Next
         BackWorkerTotal.RunWorkerAsync()
     End Sub
 
@@ -308,15 +314,15 @@ Public Class FormTransactions
     Private Sub ScrollNet()
         'Somma pesi o pezzi in BackWorker
         Dim sum(1) As Decimal
-        ' Runs on the worker thread and walks the filtered view, so the totals cover only the
-        ' visible rows.
-        For Each myRecord As DataRowView In TransactionsBindingSource
+        ' Runs on the worker thread and walks a copy of the filtered view taken on the UI thread,
+        ' so the totals cover only the visible rows.
+        For Each myValues As Object() In totalRows
             ' Null weights and pieces are skipped rather than counted as zero.
-            If myRecord.Item("Weight") IsNot System.DBNull.Value Then
-                sum(0) += CDec(myRecord.Item("Weight"))
+            If myValues(0) IsNot System.DBNull.Value Then
+                sum(0) += CDec(myValues(0))
             End If
-            If myRecord.Item("Pieces") IsNot System.DBNull.Value Then
-                sum(1) += CInt(myRecord.Item("Pieces"))
+            If myValues(1) IsNot System.DBNull.Value Then
+                sum(1) += CInt(myValues(1))
             End If
             ' Progress is reported per row so the label grows while the sum runs.
             BackWorkerTotal.ReportProgress(0, sum)
@@ -492,7 +498,9 @@ Public Class FormTransactions
         'Fill TableAdapter
         Try
             TransactionsTableAdapter.Fill(Me.DataSetMain.Transactions)
-        Catch
+        Catch ex As Exception
+            WriteLog(ex)
+            MsgBox(ex.Message)
         End Try
         TxbSearch.Focus()
         SetFilter(String.Empty)
@@ -660,8 +668,8 @@ Public Class FormTransactions
         If CType(lastRecord.Item("ProductId"), Integer) > 0 Then
             Dim stockValues As New StockValues
             stockValues.id = CType(lastRecord.Item("ProductId"), Integer)
-            stockValues.weight = CType(lastRecord.Item("Weight"), Decimal)
-            stockValues.pieces = CType(lastRecord.Item("Pieces"), Integer)
+            If lastRecord.Item("Weight") IsNot System.DBNull.Value Then stockValues.weight = CType(lastRecord.Item("Weight"), Decimal)
+            If lastRecord.Item("Pieces") IsNot System.DBNull.Value Then stockValues.pieces = CType(lastRecord.Item("Pieces"), Integer)
             stockValues.storage = CType(lastRecord.Item("Storage"), Integer)
             restoreStockValues.Add(stockValues)
         End If
@@ -743,6 +751,7 @@ Public Class FormTransactions
                                      LblDateStart.Height + 5)
         newForm.ShowDialog()
         dateStart = newForm.Calendar.SelectionStart
+        newForm.Dispose()
         ' Moving the start past the end pulls the end along, so the range is never inverted.
         If dateEnd < dateStart Then _
             dateEnd = dateStart
@@ -758,6 +767,7 @@ Public Class FormTransactions
                                      LblDateEnd.Height + 5)
         newForm.ShowDialog()
         dateEnd = newForm.Calendar.SelectionStart
+        newForm.Dispose()
         ' Moving the end before the start pulls the start back.
         If dateStart > dateEnd Then _
             dateStart = dateEnd
