@@ -22,7 +22,7 @@ Public Class FormWaitNetwork
     Private Sub TimerScanNetwork_Tick(sender As Object, e As EventArgs) Handles TimerScanNetwork.Tick
         ' Controlla la disponibilità della rete
         If My.Computer.Network.IsAvailable = True Then
-            DialogResult = Windows.Forms.DialogResult.Cancel
+            DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         End If
     End Sub
