@@ -20,7 +20,7 @@ Public Class LabelManager
         ' Only the DPI metadata changes here, not the pixel size, so the bitmap keeps the
         ' control's pixel dimensions.
         bmp.SetResolution(300.0F, 300.0F)
-        ctrl.DrawToBitmap(bmp, New Rectangle(ctrl.Left, ctrl.Top, ctrl.Width, ctrl.Height))
+        ctrl.DrawToBitmap(bmp, New Rectangle(0, 0, ctrl.Width, ctrl.Height))
 
         'Set the Print Document
         Dim printDoc As New PrintDocument
@@ -131,9 +131,9 @@ Public Class LabelManager
         'Set form dimensions
         Dim formSize As Size = labelSize
         Dim ScreenInfo As Screen = Screen.FromControl(FormMain)
-        ' Or evaluates both sides. Any screen wider than tall takes this branch, so the else
-        ' branch runs only on a portrait screen with a label that is not taller than wide.
-        If formSize.Height > formSize.Width Or ScreenInfo.Bounds.Width > ScreenInfo.Bounds.Height Then
+        ' The label image is compared with the screen in proportion, so the scaled side is the
+        ' one that would reach the screen edge first.
+        If bmpLabel.Height * ScreenInfo.Bounds.Width > bmpLabel.Width * ScreenInfo.Bounds.Height Then
             'portrait
 
             'set the height
@@ -178,7 +178,8 @@ Public Class LabelManager
 
         'Close the preview after 2 seconds
         Dim tmr As New Timer
-        ' The handler closes whichever form frmPreview references at the moment it fires.
+        ' The handler closes the form stored in the timer's Tag.
+        tmr.Tag = frmPreview
         AddHandler tmr.Tick, AddressOf ClosePreview
         tmr.Interval = 2000
         tmr.Start()
@@ -188,7 +189,7 @@ Public Class LabelManager
     Private Sub ClosePreview(sender As Object, e As EventArgs)
         Dim tmr As Timer = CType(sender, Timer)
         tmr.Stop()
-        frmPreview.Close()
+        CType(tmr.Tag, Form).Close()
     End Sub
 
 End Class
