@@ -1118,7 +1118,7 @@ Namespace My
                                 Dim items() As String = settingsRow(column.ColumnName).ToString.Split(New String() {";"}, StringSplitOptions.None)
                                 Dim scoll As New Specialized.StringCollection
                                 For i As Integer = 0 To items.Length - 1 Step 1
-                                    scoll.Add(items(i).Replace(";", "&SEMICOLON"))
+                                    scoll.Add(items(i).Replace("&SEMICOLON", ";"))
                                 Next
                                 My.Settings(column.ColumnName) = scoll
                             ElseIf property1.PropertyType.Equals(schemaTable.Columns(column.ColumnName).DataType) Then
@@ -1162,8 +1162,8 @@ Namespace My
                 If _property.PropertyType.FullName.Equals("System.Collections.Specialized.StringCollection") Then 'Handle Collection Type
                     Dim value As String = String.Empty
                     Dim scoll As Specialized.StringCollection = My.Settings(_property.Name)
-                    If scoll IsNot Nothing Then
-                        value = scoll(0)
+                    If scoll IsNot Nothing AndAlso scoll.Count > 0 Then
+                        value = scoll(0).Replace(";", "&SEMICOLON")
                         For i = 1 To scoll.Count - 1 Step 1
                             value &= ";" & scoll(i).Replace(";", "&SEMICOLON")
                         Next
