@@ -40,13 +40,14 @@ Public Class NetworkConnection
     ''' -1 means unset, and Connect replaces any negative value with 40 ms.
     ''' </summary>
     Dim response_delay As Integer = -1
+    Dim send_lock As New Object
 
     ''Public methods
 
     'Start a connection to the LANReader
     Public Sub Connect(ByVal server As String, Optional ByVal port As Integer = 2101, Optional ByVal typeConnection As Integer = -1)
         'Verify that is not already connected or connecting
-        If connection_status < CONNECTED Then
+        If connection_status = DISCONNECTED Then
 
             'verify that the type of connection is set
             If typeConnection = TCP Or typeConnection = UDP Then connection_mode = typeConnection
@@ -94,7 +95,7 @@ Public Class NetworkConnection
 
         'Close the connection and the read thread
         Try
-            If readThread IsNot Nothing AndAlso readThread.IsAlive Then
+            If readThread IsNot Nothing AndAlso readThread.IsAlive AndAlso readThread IsNot Thread.CurrentThread Then
                 connection_status = DISCONNECTED
                 RaiseEvent ConnectionChange(str_address, connection_status)
                 readThread.Abort()
@@ -290,7 +291,12 @@ Public Class NetworkConnection
             If PingTo(str_address, 5000) Then
                 If connection_mode = TCP Then
                     Dim tmpTCPClient As TcpClient = New TcpClient()
-                    tmpTCPClient.Connect(str_address, int_port)
+                    Try
+                        tmpTCPClient.Connect(str_address, int_port)
+                    Catch
+                        tmpTCPClient.Close()
+                        Throw
+                    End Try
                     ' Assigned only after Connect succeeds, so a failed attempt leaves the earlier
                     ' client in the field.
                     tcpServer = tmpTCPClient
@@ -319,12 +325,19 @@ Public Class NetworkConnection
         'The delay in response to the sending of the data is done in this separate thread to prevent a deadlock in case continues writings happen before the timeout is expired
 
         If connection_status > CONNECTING Then
-            'Time response between sends
-            Thread.Sleep(response_delay)
+            SyncLock send_lock
+                'Wait until the read loop has taken the previous command
+                Do While send_buffer <> String.Empty AndAlso connection_status = CONNECTED
+                    Thread.Sleep(1)
+                Loop
 
-            ' The buffer is overwritten, not appended, so it holds at most one pending command for
-            ' the read loop.
-            send_buffer = CType(str, String)
+                'Time response between sends
+                Thread.Sleep(If(response_delay < 0, 40, response_delay))
+
+                ' The buffer is overwritten, not appended, so it holds at most one pending command for
+                ' the read loop.
+                send_buffer = CType(str, String)
+            End SyncLock
         Else
             'Port closed
             RaiseEvent ErrorMessage(str_address, GlobalMessages.Translate("Porta chiusa. Impossibile trasmettere sulla porta..."))
