@@ -217,6 +217,8 @@ Public Class ReportManagement
 
             MsgBox(exceptionObj.Message)
         End Try
+
+        PrintView.Dispose()
     End Sub
 
     ''' <summary>
@@ -597,6 +599,10 @@ Public Class ReportManagement
 
             e.Graphics.DrawString(pageCount, fntContent, Brushes.Black, rightPrint - pageCountLength, bottomPrint)
 
+            fntContent.Dispose()
+            fntContentBold.Dispose()
+            fntTitle.Dispose()
+
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -822,10 +828,9 @@ Public Class ReportManagement
             'Salva le ultime preferenze
             My.Settings.ExportDataExtension = saveFile.FilterIndex
 
-            ' The export runs on its own thread. The path is passed as Object because that is the
-            ' signature of the thread start routine.
-            Dim exportThread As New Thread(AddressOf ExportData)
-            exportThread.Start(saveFile.FileName)
+            ' The export runs on the UI thread. The path is passed as Object because that is the
+            ' signature of the export routine.
+            ExportData(saveFile.FileName)
 
         End If
 
@@ -900,117 +905,73 @@ Public Class ReportManagement
         End If
 
         'workbook
-        Dim con As New OleDbConnection
-        con.ConnectionString = connectionString
-        con.Open()
+        Using con As New OleDbConnection
+            con.ConnectionString = connectionString
+            con.Open()
 
-        Dim dbcomm As New OleDbCommand
-        dbcomm.Connection = con
+            Dim dbcomm As New OleDbCommand
+            dbcomm.Connection = con
 
-        Dim query As String = String.Empty
-        Dim create As String = String.Empty
-
-        For colIndex As Integer = 0 To dataGridReport.ColumnCount - 1
-
-            If ColumnEnabled(colIndex) Then
-
-                If query <> String.Empty Then
-
-                    query &= ","
-                    create &= ","
-
-                End If
-
-                query &= "["
-                create &= "["
-                Dim colHeader As String = ColumnByDisplayIndex(colIndex).HeaderText
-                ' Dots and square brackets are removed because the names are written inside [ ].
-                colHeader = colHeader.Replace(".", "")
-                colHeader = colHeader.Replace("[", "")
-                colHeader = colHeader.Replace("]", "")
-
-                Dim coun As Integer = 1
-                Dim cname As String = colHeader
-
-                ' Repeated headers get a counter. For example, two "Qty" columns become [Qty] and
-                ' [Qty (2)].
-                While query.Contains("[" & cname & "]")
-
-                    coun += 1
-                    cname = colHeader & " (" & coun & ")"
-
-                End While
-
-                query &= cname
-                create &= cname
-
-                query &= "]"
-                create &= "]"
-
-                Dim colType As String = ColumnByDisplayIndex(colIndex).DefaultCellStyle.Format
-
-                ' The cell format string decides the column type. A D, d, G or g gives a date, N
-                ' gives float, C gives currency, and anything else gives text of 255 characters.
-                If colType.Contains("D") Or colType.Contains("d") Or colType.Contains("G") Or colType.Contains("g") Then
-
-                    create &= " date"
-
-                ElseIf colType.Contains("N") Then
-
-                    create &= " float"
-
-                ElseIf colType.Contains("C") Then
-
-                    create &= " currency"
-
-                Else
-
-
-                    create &= " char(255)"
-
-                End If
-
-            End If
-
-        Next
-
-        ' The table name becomes the worksheet name, so it follows the translated MSG_SHEET1.
-        dbcomm.CommandText = "CREATE TABLE " & MSG_SHEET1 & " (" & create & ")"
-        dbcomm.ExecuteNonQuery()
-
-        Dim totalRows As Integer = TotalDataGridRows()
-
-        For rowIndex As Integer = 0 To totalRows - 1
-
-            Dim Values As String = String.Empty
-            ' Parameters are positional "?" values. They are cleared for each row and added in the
-            ' same column order as the field list.
-            dbcomm.Parameters.Clear()
+            Dim query As String = String.Empty
+            Dim create As String = String.Empty
 
             For colIndex As Integer = 0 To dataGridReport.ColumnCount - 1
 
                 If ColumnEnabled(colIndex) Then
 
-                    If Values <> String.Empty Then Values &= ","
+                    If query <> String.Empty Then
+
+                        query &= ","
+                        create &= ","
+
+                    End If
+
+                    query &= "["
+                    create &= "["
+                    Dim colHeader As String = ColumnByDisplayIndex(colIndex).HeaderText
+                    ' Dots and square brackets are removed because the names are written inside [ ].
+                    colHeader = colHeader.Replace(".", "")
+                    colHeader = colHeader.Replace("[", "")
+                    colHeader = colHeader.Replace("]", "")
+
+                    Dim coun As Integer = 1
+                    Dim cname As String = colHeader
+
+                    ' Repeated headers get a counter. For example, two "Qty" columns become [Qty] and
+                    ' [Qty (2)].
+                    While query.Contains("[" & cname & "]")
+
+                        coun += 1
+                        cname = colHeader & " (" & coun & ")"
+
+                    End While
+
+                    query &= cname
+                    create &= cname
+
+                    query &= "]"
+                    create &= "]"
 
                     Dim colType As String = ColumnByDisplayIndex(colIndex).DefaultCellStyle.Format
 
-                    If colType.Contains("N") Or colType.Contains("C") Then
+                    ' The cell format string decides the column type. A D, d, G or g gives a date, N
+                    ' gives float, C gives currency, and anything else gives text of 255 characters.
+                    If colType.Contains("D") Or colType.Contains("d") Or colType.Contains("G") Or colType.Contains("g") Then
 
-                        ' Numbers and currency are put into the statement as literals, with the UI
-                        ' culture's currency decimal separator changed to ".". For example,
-                        ' "12,50" becomes 12.50.
-                        Values &= ItemByDisplayIndex(colIndex, rowIndex).Value.ToString.Replace(My.Application.UICulture.NumberFormat.CurrencyDecimalSeparator, ".")
+                        create &= " date"
 
-                    ElseIf colType.Contains("D") Or colType.Contains("d") Or colType.Contains("G") Or colType.Contains("g") Then
+                    ElseIf colType.Contains("N") Then
 
-                        Values &= "?"
-                        dbcomm.Parameters.AddWithValue("?", ItemByDisplayIndex(colIndex, rowIndex).Value.ToString)
+                        create &= " float"
+
+                    ElseIf colType.Contains("C") Then
+
+                        create &= " currency"
 
                     Else
 
-                        Values &= "?"
-                        dbcomm.Parameters.AddWithValue("?", ItemByDisplayIndex(colIndex, rowIndex).FormattedValue.ToString)
+
+                        create &= " char(255)"
 
                     End If
 
@@ -1018,14 +979,60 @@ Public Class ReportManagement
 
             Next
 
-            Dim campi As String = "INSERT INTO " & MSG_SHEET1 & " (" & query & ") values (" & Values & ")"
-
-            dbcomm.CommandText = (campi)
+            ' The table name becomes the worksheet name, so it follows the translated MSG_SHEET1.
+            dbcomm.CommandText = "CREATE TABLE " & MSG_SHEET1 & " (" & create & ")"
             dbcomm.ExecuteNonQuery()
 
-        Next
+            Dim totalRows As Integer = TotalDataGridRows()
 
-        con.Close()
+            For rowIndex As Integer = 0 To totalRows - 1
+
+                Dim Values As String = String.Empty
+                ' Parameters are positional "?" values. They are cleared for each row and added in the
+                ' same column order as the field list.
+                dbcomm.Parameters.Clear()
+
+                For colIndex As Integer = 0 To dataGridReport.ColumnCount - 1
+
+                    If ColumnEnabled(colIndex) Then
+
+                        If Values <> String.Empty Then Values &= ","
+
+                        Dim colType As String = ColumnByDisplayIndex(colIndex).DefaultCellStyle.Format
+
+                        If colType.Contains("N") Or colType.Contains("C") Then
+
+                            ' Numbers and currency are put into the statement as literals, with the UI
+                            ' culture's currency decimal separator changed to ".". For example,
+                            ' "12,50" becomes 12.50.
+                            Dim numValue As String = ItemByDisplayIndex(colIndex, rowIndex).Value.ToString.Replace(My.Application.UICulture.NumberFormat.CurrencyDecimalSeparator, ".")
+                            Values &= If(numValue.Trim() = String.Empty, "NULL", numValue)
+
+                        ElseIf colType.Contains("D") Or colType.Contains("d") Or colType.Contains("G") Or colType.Contains("g") Then
+
+                            Values &= "?"
+                            dbcomm.Parameters.AddWithValue("?", ItemByDisplayIndex(colIndex, rowIndex).Value.ToString)
+
+                        Else
+
+                            Values &= "?"
+                            dbcomm.Parameters.AddWithValue("?", ItemByDisplayIndex(colIndex, rowIndex).FormattedValue.ToString)
+
+                        End If
+
+                    End If
+
+                Next
+
+                Dim campi As String = "INSERT INTO " & MSG_SHEET1 & " (" & query & ") values (" & Values & ")"
+
+                dbcomm.CommandText = (campi)
+                dbcomm.ExecuteNonQuery()
+
+            Next
+
+            con.Close()
+        End Using
     End Sub
 
     ''' <summary>
@@ -1079,7 +1086,7 @@ Public Class ReportManagement
 
                         ' Each value is wrapped in double quotes and its commas become dots. No
                         ' header row is written.
-                        rowCsv += """" & ItemByDisplayIndex(colIndex, rowIndex).FormattedValue.ToString.Replace(",", ".") & """"
+                        rowCsv += """" & ItemByDisplayIndex(colIndex, rowIndex).FormattedValue.ToString.Replace(",", ".").Replace("""", """""") & """"
 
                     End If
 
