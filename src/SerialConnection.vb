@@ -8,6 +8,7 @@ Public Class SerialConnection
     Dim serialPort As New SerialPort
     Dim port As String
     Dim endChar As Char
+    Dim sendChain As Threading.Thread
     ''' <summary>
     ''' -1 means not set yet, so Connect applies 40 ms.
     ''' </summary>
@@ -93,10 +94,17 @@ Public Class SerialConnection
         Try
             If serialPort.IsOpen Then
                 Try
-                    ' Each call starts its own thread, so nothing here orders two sends made close
-                    ' together.
-                    Dim data As New Threading.Thread(AddressOf Me.SendData)
-                    data.Start(value)
+                    ' Each call starts its own thread, which waits for the previous send to finish,
+                    ' so sends keep their order and do not overlap.
+                    SyncLock serialPort
+                        Dim previous As Threading.Thread = sendChain
+                        Dim data As New Threading.Thread(Sub()
+                                                             If previous IsNot Nothing Then previous.Join()
+                                                             SendData(value)
+                                                         End Sub)
+                        sendChain = data
+                        data.Start()
+                    End SyncLock
                 Catch ex As Exception
                     RaiseEvent ErrorMessage(port, ex.Message)
                 End Try
@@ -152,6 +160,8 @@ Public Class SerialConnection
                     Disconnect()
                     ' Reconnects on the new port and keeps the other current settings.
                     Connect(value, serialPort.BaudRate, serialPort.Parity, serialPort.DataBits, serialPort.StopBits, serialPort.Handshake, serialPort.WriteTimeout)
+                Else
+                    port = value
                 End If
             End If
         End Set
@@ -166,6 +176,8 @@ Public Class SerialConnection
                 If serialPort.IsOpen Then
                     Disconnect()
                     Connect(serialPort.PortName, value, serialPort.Parity, serialPort.DataBits, serialPort.StopBits, serialPort.Handshake, serialPort.WriteTimeout)
+                Else
+                    serialPort.BaudRate = value
                 End If
             End If
         End Set
@@ -238,7 +250,7 @@ Public Class SerialConnection
 
     Private Sub SerialPort_ErrorReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialErrorReceivedEventArgs)
         Try
-            RaiseEvent ErrorMessage(port, e.ToString())
+            RaiseEvent ErrorMessage(port, e.EventType.ToString())
         Catch
         End Try
     End Sub
