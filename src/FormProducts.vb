@@ -829,10 +829,10 @@ Public Class FormProducts
 
         ' Sovrascrive l'archivio su file con i dati visualizzati
         UpdateRecords()
-        ' UpdateRecords catches and shows its own errors, so notSaved and the save button are
-        ' reset even after a failed update.
-        notSaved = False
-        BtnSave.Enabled = False
+        ' UpdateRecords catches and shows its own errors; after a failed update the changes are
+        ' still pending, so notSaved and the save button stay set.
+        notSaved = DataSetMain.Products.GetChanges() IsNot Nothing
+        BtnSave.Enabled = notSaved
         Cursor = Cursors.Default
     End Sub
 
