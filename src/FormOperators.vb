@@ -365,7 +365,7 @@ Public Class FormOperators
 
     Private Sub SetFilter(value As String)
         Dim unionFilter As String = "(" & UtilityFunctions.WorkStationFilter & ")"
-        Dim finalValue As String = value.TrimStart(" "c).TrimEnd(" "c).Replace("'", "''")
+        Dim finalValue As String = System.Text.RegularExpressions.Regex.Replace(value.TrimStart(" "c).TrimEnd(" "c), "[\[\]\*%]", "[$0]").Replace("'", "''")
         If finalValue <> String.Empty Then unionFilter &= " AND ((Alias LIKE '" & finalValue & "%')" & " OR (Name LIKE '" & finalValue & "%')" & " OR (Surname LIKE '" & finalValue & "%'))"
         If unionFilter <> CurrentBindingSource.Filter Then CurrentBindingSource.Filter = unionFilter
     End Sub

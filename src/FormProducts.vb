@@ -975,9 +975,10 @@ Public Class FormProducts
         Dim searchString As String = value.TrimStart(" ").TrimEnd(" ")
         If searchString <> String.Empty Then
             ' Single quotes are doubled so the text stays inside the quoted literal of the filter
-            ' expression, so "d'oro" becomes "d''oro". The LIKE patterns match prefixes only: "ab"
-            ' finds codes, names or categories that start with "ab".
-            Dim escapedString As String = searchString.Replace("'", "''")
+            ' expression, so "d'oro" becomes "d''oro", and [ ] * % are bracketed so they match
+            ' literally. The LIKE patterns match prefixes only: "ab" finds codes, names or
+            ' categories that start with "ab".
+            Dim escapedString As String = System.Text.RegularExpressions.Regex.Replace(searchString, "[\[\]\*%]", "[$0]").Replace("'", "''")
             newFilter &= " AND ((Code LIKE '" & escapedString & "%') OR (Name LIKE '" & escapedString & "%') OR (Category LIKE '" & escapedString & "%'))"
         End If
 
