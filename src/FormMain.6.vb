@@ -382,9 +382,11 @@ Partial Public Class FormMain
         If printerLogo Is Nothing Then
             If My.Computer.FileSystem.FileExists(ApplicationDirectory(FOLDERS.MAIN) & "\Logo.png") Then
                 Try
-                    Dim sr As New StreamReader(ApplicationDirectory(FOLDERS.MAIN) & "\Logo.png")
-                    printerLogo = New Bitmap(sr.BaseStream)
-                    sr.Dispose()
+                    Using sr As New StreamReader(ApplicationDirectory(FOLDERS.MAIN) & "\Logo.png")
+                        Using loadedLogo As New Bitmap(sr.BaseStream)
+                            printerLogo = New Bitmap(loadedLogo)
+                        End Using
+                    End Using
                 Catch ex As Exception
                     printerLogo = My.Resources.DefaultLogo
                     WriteLog(ex)
@@ -429,7 +431,9 @@ Partial Public Class FormMain
                         GC.WaitForPendingFinalizers()
                         Dim pixels() As Byte = CType(product.Item("Image"), Byte())
                         Dim ms = New MemoryStream(pixels)
-                        frmLabel.PnlProductImage.BackgroundImage = New Bitmap(ms)
+                        Using loadedPicture As New Bitmap(ms)
+                            frmLabel.PnlProductImage.BackgroundImage = New Bitmap(loadedPicture)
+                        End Using
                         frmLabel.PnlProductImage.Visible = True
                         ms.Dispose() 'release resources on memory stream object
                     Catch
