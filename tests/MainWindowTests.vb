@@ -179,9 +179,14 @@ Public Class MainWindowTests
         Dim ws = UseWorkstation("MW-login")
         AddOperator("Anna", "Capo", "1234", True, ws)
         AddOperator("Bruno", "", "", False, ws)
-        Dim listed As String() = Nothing, errors As New List(Of String), stillOpen As Boolean
+        Dim listed As String() = Nothing, errors As New List(Of String), stillOpen As Boolean, wildcardFound As Boolean
         Answer(Of FormLogin)(Sub(f)
                                  listed = f.ListViewOperators.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
+                                 ' A wildcard in the search text is taken literally: nobody is called "Ca*...".
+                                 f.TxbSearch.Text = "Ca*"
+                                 f.BtnSearch.PerformClick()
+                                 wildcardFound = f.ListViewOperators.Visible
+                                 f.TxbSearch.Text = String.Empty
                                  Login(f, "Capo", "4321")
                                  errors.Add(f.LblError.Text)
                                  f.TxbPassword.Text = String.Empty
@@ -195,6 +200,7 @@ Public Class MainWindowTests
         Assert.Contains("hai sbagliato la password", errors(0))
         Assert.Contains("inserire la password", errors(1))
         Assert.True(stillOpen)
+        Assert.False(wildcardFound)
         Assert.Equal("Capo", main.LblOperator.Text)
         Assert.True(main.IsAdministrator)
 
@@ -360,6 +366,8 @@ Public Class MainWindowTests
         Dim expectedLoad As Integer = LowestFreeJob(1), choice As Boolean
         Answer(Of FormJob)(Sub(f)
                                choice = f.TlpStorageMode.Visible
+                               ' A typed number too large for an integer is replaced as any other.
+                               f.TxbJob.Text = "202612170001"
                                f.BtnLoad.PerformClick()
                                proposed = f.TxbJob.Text
                                f.BtnOk.PerformClick()

@@ -366,6 +366,17 @@ Public Class WeighingTests
         ' Unloaded from the product's stock.
         Dim stock As DataRow = Product(id)
         Assert.Equal("8.75|500", stock("StockWgt") & "|" & stock("StockPcs"))
+
+        ' With the scale in grams the dialog follows the live weight in grams.
+        Settings(Sub(f) f.CmbScaleUm1.SelectedIndex = UM.GR)
+        Try
+            Dim dialog = Open(Of FormTransaction)(main.BtnStore)
+            Scale("gross 1.5")
+            Assert.True(Ui.WaitFor(Function() dialog.LblWeight.Text = "1500 g"))
+            Ui.Run(Sub() dialog.BtnCancel.PerformClick())
+        Finally
+            Settings(Sub(f) f.CmbScaleUm1.SelectedIndex = UM.KG)
+        End Try
     End Sub
 
     <Fact>
