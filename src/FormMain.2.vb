@@ -52,7 +52,7 @@ Partial Public Class FormMain
         zeroChecked = New Boolean(1) {}
         scaleName = New String(1) {}
         scaleMinWeight = New Decimal(1) {}
-        numChampions = WAIT_SAMPLE
+        numChampions = 10
 
         ' Set the remote controls
         remoteControlsEnabled = New Boolean(1) {}

@@ -156,9 +156,9 @@ Partial Public Class FormMain
             Dim message As String = "WG" 'new/modify vehicle message id
             ' Vehicle records use four digits, matching the cap of 4999.
             message += (i + 1).ToString.PadLeft(4, "0"c) & vbTab 'record index
-            ' Plates longer than END_SAMPLE characters are cut to that length; shorter ones are
+            ' Plates longer than 12 characters are cut to that length; shorter ones are
             ' sent as they are.
-            If row("Plate").ToString.Length > END_SAMPLE Then message += row("Plate").ToString.Substring(0, END_SAMPLE) & vbTab Else message += row("Plate").ToString & vbTab 'vehicle plate
+            If row("Plate").ToString.Length > 12 Then message += row("Plate").ToString.Substring(0, 12) & vbTab Else message += row("Plate").ToString & vbTab 'vehicle plate
             message += row("Name").ToString & vbTab 'vehicle name
             message += row("Carrier").ToString & vbTab 'vehicle carrier
             ' The tare is right aligned with spaces to seven characters; longer values are not
@@ -645,9 +645,9 @@ Partial Public Class FormMain
 
         Dim p As Panel = sender
         Dim oldHeight As Integer = p.Height
-        ' Synchronous pulse: the panel grows by END_SAMPLE pixels and back, repainting at each
+        ' Synchronous pulse: the panel grows by 12 pixels and back, repainting at each
         ' step, before the action runs. The width moves with the height.
-        While p.Height < oldHeight + END_SAMPLE
+        While p.Height < oldHeight + 12
             p.Height += 1
             p.Width += 1
             p.Refresh()

@@ -469,9 +469,9 @@ Partial Public Class FormMain
                                 codeValue = ss.ToString().PadLeft(2, "0"c)
                                 '
                             Case "#SER"
-                                codeValue = TextAlign(serial, WAIT_SAMPLE, HorizontalAlignment.Center, False)
+                                codeValue = TextAlign(serial, 10, HorizontalAlignment.Center, False)
                             Case "#LOT"
-                                codeValue = TextAlign(Batch, END_SAMPLE, HorizontalAlignment.Center, False)
+                                codeValue = TextAlign(Batch, 12, HorizontalAlignment.Center, False)
                             Case "#BCH"
                                 codeValue = Batch
                             Case "#WFS" ' rilevo alibi memory 
@@ -510,11 +510,11 @@ Partial Public Class FormMain
                                 ' Gross is net plus tare, printed unscaled and without a unit.
                                 codeValue = (Peso + tara).ToString()
                             Case "#UTR"
-                                codeValue = TextAlign((tara * weightFactor).ToString() & " " & weightUm, WAIT_SAMPLE, HorizontalAlignment.Center, False)
+                                codeValue = TextAlign((tara * weightFactor).ToString() & " " & weightUm, 10, HorizontalAlignment.Center, False)
                             Case "#UNT"
-                                codeValue = TextAlign((Peso * weightFactor).ToString() & " " & weightUm, WAIT_SAMPLE, HorizontalAlignment.Center, False)
+                                codeValue = TextAlign((Peso * weightFactor).ToString() & " " & weightUm, 10, HorizontalAlignment.Center, False)
                             Case "#UGR"
-                                codeValue = TextAlign(((Peso * weightFactor) + (tara * weightFactor)).ToString() & " " & weightUm, WAIT_SAMPLE, HorizontalAlignment.Center, False)
+                                codeValue = TextAlign(((Peso * weightFactor) + (tara * weightFactor)).ToString() & " " & weightUm, 10, HorizontalAlignment.Center, False)
                             Case "#WKG"
                                 codeValue = weightUm
                             Case "#WPR"
@@ -527,7 +527,7 @@ Partial Public Class FormMain
                                 ' #UPR always appends " g", whatever unit the scale uses.
                                 codeValue = TextAlign(Convert.ToDouble(pmu).ToString() & " g", 16, HorizontalAlignment.Center, False)
                             Case "#UAM"
-                                codeValue = TextAlign(Qta.ToString(), WAIT_SAMPLE, HorizontalAlignment.Center, False)
+                                codeValue = TextAlign(Qta.ToString(), 10, HorizontalAlignment.Center, False)
                             Case "#SET"
                                 codeValue = Peso1.ToString()
                             Case "#SKG"
@@ -594,7 +594,7 @@ Partial Public Class FormMain
                                     x = CInt(numero)
                                 End If
                                 '
-                                numero = ChrW(data(k + WAIT_SAMPLE)) & ChrW(data(k + SET_SAMPLE)) & ChrW(data(k + END_SAMPLE)) & ChrW(data(k + EXIT_SAMPLE))
+                                numero = ChrW(data(k + 10)) & ChrW(data(k + 11)) & ChrW(data(k + 12)) & ChrW(data(k + 13))
                                 If IsNumeric(numero) Then
                                     y = CInt(numero)
                                 End If

@@ -192,7 +192,7 @@ Partial Public Class FormMain
             Dim pmuLen As Integer = 7
             ' Model 1 takes a 9-character pmu field and other models 7. The value is shortened the
             ' same way as the tare.
-            If scaleModel(currentScale) = 1 Then pmuLen = 9
+            If scaleModel(currentScale) = MODEL.LA Then pmuLen = 9
             Do While valNum.Length > pmuLen
                 Dim decimals As Integer = CountDecimals(valNum)
                 If decimals > 0 Then decimals -= 1
@@ -287,7 +287,7 @@ Partial Public Class FormMain
             cmdData = "SAMPLEI"
 
             Dim pcsLen As Integer = 6
-            If scaleModel(currentScale) = 1 Then pcsLen = WAIT_SAMPLE
+            If scaleModel(currentScale) = MODEL.LA Then pcsLen = 10
             ' The count must fit in pcsLen digits, so it is divided by 10 until it does.
             ' Math.Round rounds halves to even: 1234565 becomes 123456 and 1234567 becomes 123457.
             Do While numChampions >= 10 ^ pcsLen
@@ -312,7 +312,7 @@ Partial Public Class FormMain
         cmdData = "SAMPLEU"
 
         Dim pcsLen As Integer = 6
-        If scaleModel(currentScale) = 1 Then pcsLen = WAIT_SAMPLE
+        If scaleModel(currentScale) = MODEL.LA Then pcsLen = 10
         Do While newChampions >= 10 ^ pcsLen
             ' Uses the same reduction as StartSample. Only the command string is prepared here: no
             ' status is set and ReadyToCommand is not awaited.
@@ -332,7 +332,7 @@ Partial Public Class FormMain
         cmdData = "SAMPLEC"
 
         Dim pcsLen As Integer = 6
-        If scaleModel(currentScale) = 1 Then pcsLen = WAIT_SAMPLE
+        If scaleModel(currentScale) = MODEL.LA Then pcsLen = 10
         Do While newChampions >= 10 ^ pcsLen
             newChampions = Math.Round(CDec(newChampions / 10), 0).ToString()
         Loop
@@ -439,7 +439,7 @@ Partial Public Class FormMain
     End Sub
 
     ''' <summary>
-    ''' Parses the scale frame by fixed character positions: weight at 3, tare at WAIT_SAMPLE, pmu
+    ''' Parses the scale frame by fixed character positions: weight at 3, tare at 10, pmu
     ''' at 17 (9 wide on model 1, otherwise 7), pieces at 24 (6 wide) or at 26 on model 1. Both ','
     ''' and '.' become currentSeparator and spaces are dropped, so CDec parses under the current
     ''' culture. A frame too short for Substring throws and is reported through the Catch.
@@ -468,10 +468,10 @@ Partial Public Class FormMain
             Else
                 ' Retrieve scale weights
                 weightValue = data.Substring(weightIndex, weightLen).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
-                tareValue = data.Substring(WAIT_SAMPLE, tareLen).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
-                If scaleModel(scale) = 1 Then
+                tareValue = data.Substring(10, tareLen).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
+                If scaleModel(scale) = MODEL.LA Then
                     pmuValue = data.Substring(pmuInnex, 9).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
-                    pcsValue = data.Substring(26, WAIT_SAMPLE).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
+                    pcsValue = data.Substring(26, 10).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
                 Else
                     pmuValue = data.Substring(pmuInnex, pmuLen).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
                     pcsValue = data.Substring(pcsIndex, pcsLen).Replace(",", currentSeparator).Replace(".", currentSeparator).Replace(" ", String.Empty)
@@ -592,7 +592,7 @@ Partial Public Class FormMain
                 productId = data.Substring(30, 4)
                 customerId = data.Substring(34, 4)
                 supplierId = data.Substring(38, 4)
-                modelCode = data.Substring(49, END_SAMPLE).TrimEnd(" "c)
+                modelCode = data.Substring(49, 12).TrimEnd(" "c)
             Else
                 productId = data.Substring(30, 6)
                 customerId = data.Substring(36, 6)
