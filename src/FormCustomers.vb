@@ -102,16 +102,7 @@ Public Class FormCustomers
 
         'Riempimento della tabella
         Me.TlpMain.Visible = True
-        ' FillRecords applies only the agency filter. SetArchiveMode must follow it to add the
-        ' customer/supplier and search conditions.
         FillRecords()
-        SetArchiveMode()
-        If openId > 0 Then
-            Dim index As Integer = CurrentBindingSource.Find("ID", openId)
-            If index >= 0 Then
-                CurrentBindingSource.Position = index
-            End If
-        End If
 
         ' With an empty list, focus goes to the free-text field, which is the only way to confirm
         ' a selection.
@@ -422,8 +413,10 @@ Public Class FormCustomers
     Private Sub FillRecords()
         Try
             ' ClearBeforeFill is True, so every Fill replaces the whole Customers table and drops
-            ' any unsaved added, edited or deleted rows.
-            CurrentBindingSource.Filter = UtilityFunctions.AgencyFilter
+            ' any unsaved added, edited or deleted rows. SetArchiveMode sets the whole filter
+            ' (agency, customer/supplier and search), so the record below is looked up in the list
+            ' shown.
+            SetArchiveMode()
 
             Me.CurrentTableAdapter.Fill(Me.DataSetMain.Customers)
 
