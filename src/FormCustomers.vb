@@ -607,24 +607,6 @@ Public Class FormCustomers
 
     End Sub
 
-    'Rende il testo utilizzabile come valore letterale in un'espressione LIKE del filtro
-    Private Function EscapeLikeValue(ByVal value As String) As String
-        ' A quote is doubled to close no string literal, and [ ] * % are bracketed so the filter
-        ' expression reads them literally. For example, O'Neil 50% becomes O''Neil 50[%].
-        Dim sb As New System.Text.StringBuilder
-        For Each c As Char In value
-            Select Case c
-                Case "'"c
-                    sb.Append("''")
-                Case "["c, "]"c, "*"c, "%"c
-                    sb.Append("[").Append(c).Append("]")
-                Case Else
-                    sb.Append(c)
-            End Select
-        Next
-        Return sb.ToString
-    End Function
-
     'FUNZIONI PER LA GESTIONE DEL CAMBIO AREA (PASSA DA ARCHVIO CLIENTI A FORNITORI)
 
     'Imposta il filtro per la visualizzazione dell'archivio coerentente con la scelta

@@ -351,7 +351,7 @@ Public Class FormLogin
         Dim NewFilter As String = "(" & WorkStationFilter & ")"
         Dim CriteriaToSearch As String = TxbSearch.Text.TrimStart(" ").TrimEnd(" ")
         If CriteriaToSearch <> String.Empty Then
-            Dim SafeCriteria As String = System.Text.RegularExpressions.Regex.Replace(CriteriaToSearch, "[\[\]\*%]", "[$0]").Replace("'", "''")
+            Dim SafeCriteria As String = EscapeLikeValue(CriteriaToSearch)
             NewFilter &= " AND " &
                     "(" &
                         "(Alias LIKE '" & SafeCriteria & "%')" & " OR " &

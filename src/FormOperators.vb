@@ -368,7 +368,7 @@ Public Class FormOperators
 
     Private Sub SetFilter(value As String)
         Dim unionFilter As String = "(" & UtilityFunctions.WorkStationFilter & ")"
-        Dim finalValue As String = System.Text.RegularExpressions.Regex.Replace(value.TrimStart(" "c).TrimEnd(" "c), "[\[\]\*%]", "[$0]").Replace("'", "''")
+        Dim finalValue As String = EscapeLikeValue(value.TrimStart(" "c).TrimEnd(" "c))
         If finalValue <> String.Empty Then unionFilter &= " AND ((Alias LIKE '" & finalValue & "%')" & " OR (Name LIKE '" & finalValue & "%')" & " OR (Surname LIKE '" & finalValue & "%'))"
         If unionFilter <> CurrentBindingSource.Filter Then CurrentBindingSource.Filter = unionFilter
     End Sub

@@ -978,7 +978,7 @@ Public Class FormProducts
             ' expression, so "d'oro" becomes "d''oro", and [ ] * % are bracketed so they match
             ' literally. The LIKE patterns match prefixes only: "ab" finds codes, names or
             ' categories that start with "ab".
-            Dim escapedString As String = System.Text.RegularExpressions.Regex.Replace(searchString, "[\[\]\*%]", "[$0]").Replace("'", "''")
+            Dim escapedString As String = EscapeLikeValue(searchString)
             newFilter &= " AND ((Code LIKE '" & escapedString & "%') OR (Name LIKE '" & escapedString & "%') OR (Category LIKE '" & escapedString & "%'))"
         End If
 

@@ -39,6 +39,24 @@ Module UtilityFunctions
     End Get
   End Property
 
+  'Rende il testo utilizzabile come valore letterale in un'espressione LIKE del filtro
+  Public Function EscapeLikeValue(ByVal value As String) As String
+    ' A quote is doubled to close no string literal, and [ ] * % are bracketed so the filter
+    ' expression reads them literally. For example, O'Neil 50% becomes O''Neil 50[%].
+    Dim sb As New System.Text.StringBuilder
+    For Each c As Char In value
+      Select Case c
+        Case "'"c
+          sb.Append("''")
+        Case "["c, "]"c, "*"c, "%"c
+          sb.Append("[").Append(c).Append("]")
+        Case Else
+          sb.Append(c)
+      End Select
+    Next
+    Return sb.ToString
+  End Function
+
   ReadOnly Property WorkStationFilter() As String
     Get
       Return "WorkStation LIKE '" & Replace(FormMain.Workstation, "'", "''") & "'"
