@@ -155,11 +155,9 @@ Public Class FormLogin
                 Dim UserImageName As String = AppDir & "\" & ID & ".png"
                 If (AppDir <> String.Empty) AndAlso My.Computer.FileSystem.FileExists(UserImageName) Then
                     Using BmpStream As New StreamReader(UserImageName)
-                        Using SourceBmp As New Bitmap(BmpStream.BaseStream)
-                            Dim Bmp As New Bitmap(SourceBmp)
-                            ImageListSmall.Images.Add(ID, Bmp)
-                            ImageListLarge.Images.Add(ID, Bmp)
-                        End Using
+                        Dim Bmp As Bitmap = LoadBitmapCopy(BmpStream.BaseStream)
+                        ImageListSmall.Images.Add(ID, Bmp)
+                        ImageListLarge.Images.Add(ID, Bmp)
                     End Using
                 Else
                     Dim Bmp As New Bitmap(My.Resources.UserDefault)
@@ -214,9 +212,7 @@ Public Class FormLogin
             Dim UserImageName As String = AppDir & "\" & SelectedItem.ImageKey & ".png"
             If (AppDir <> String.Empty) AndAlso My.Computer.FileSystem.FileExists(UserImageName) Then
                 Using BmpStream As New StreamReader(UserImageName)
-                    Using SourceBmp As New Bitmap(BmpStream.BaseStream)
-                        PicOperator.Image = New Bitmap(SourceBmp)
-                    End Using
+                    PicOperator.Image = LoadBitmapCopy(BmpStream.BaseStream)
                 End Using
             Else
                 PicOperator.Image = My.Resources.UserDefault

@@ -763,9 +763,7 @@ Partial Public Class FormMain
             ' An image that fails to decode leaves the logo unchanged and only shows a message.
             Using imageStream As New IO.MemoryStream(dbImage, 0, dbImage.Length)
                 Try
-                    Using bitmapImage As System.Drawing.Image = New Bitmap(imageStream)
-                        lastProduct.logo = New Bitmap(bitmapImage)
-                    End Using
+                    lastProduct.logo = LoadBitmapCopy(imageStream)
                 Catch ex As Exception
                     ShowMessage(ex.Message, True, 3000, False)
                 End Try

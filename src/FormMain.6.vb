@@ -383,9 +383,7 @@ Partial Public Class FormMain
             If My.Computer.FileSystem.FileExists(ApplicationDirectory(FOLDERS.MAIN) & "\Logo.png") Then
                 Try
                     Using sr As New StreamReader(ApplicationDirectory(FOLDERS.MAIN) & "\Logo.png")
-                        Using loadedLogo As New Bitmap(sr.BaseStream)
-                            printerLogo = New Bitmap(loadedLogo)
-                        End Using
+                        printerLogo = LoadBitmapCopy(sr.BaseStream)
                     End Using
                 Catch ex As Exception
                     printerLogo = My.Resources.DefaultLogo
@@ -431,9 +429,7 @@ Partial Public Class FormMain
                         GC.WaitForPendingFinalizers()
                         Dim pixels() As Byte = CType(product.Item("Image"), Byte())
                         Dim ms = New MemoryStream(pixels)
-                        Using loadedPicture As New Bitmap(ms)
-                            frmLabel.PnlProductImage.BackgroundImage = New Bitmap(loadedPicture)
-                        End Using
+                        frmLabel.PnlProductImage.BackgroundImage = LoadBitmapCopy(ms)
                         frmLabel.PnlProductImage.Visible = True
                         ms.Dispose() 'release resources on memory stream object
                     Catch

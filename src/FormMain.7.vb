@@ -61,9 +61,7 @@ Partial Public Class FormMain
                     If My.Computer.FileSystem.FileExists(ApplicationDirectory(2) & "\Logo.png") Then
                         Try
                             Using objStreamReader = New StreamReader(ApplicationDirectory(2) & "\Logo.png")
-                                Using loadedLogo As New Bitmap(objStreamReader.BaseStream)
-                                    printerLogo = New Bitmap(loadedLogo)
-                                End Using
+                                printerLogo = LoadBitmapCopy(objStreamReader.BaseStream)
                             End Using
                         Catch ex As Exception
                             ' File can not be opened
@@ -234,9 +232,7 @@ Partial Public Class FormMain
                                 GC.Collect() : GC.WaitForPendingFinalizers()
                                 Dim bits As Byte() = CType(f("Image"), Byte())
                                 Dim memStream As New MemoryStream(bits)
-                                Using loadedPicture As New Bitmap(CType(memStream, Stream))
-                                    productPicture = New Bitmap(loadedPicture)
-                                End Using
+                                productPicture = LoadBitmapCopy(memStream)
                                 memStream.Dispose()
                             Catch
                             End Try

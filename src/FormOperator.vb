@@ -242,10 +242,7 @@ Public Class FormOperator
                 Dim newImage As Image
                 ' If the file is not a loadable image, the exception is swallowed. The current
                 ' picture, its tag and the reset link stay unchanged.
-                Dim myBitmap As Bitmap
-                Using streamBitmap As Bitmap = New Bitmap(readerImage.BaseStream)
-                    myBitmap = New Bitmap(streamBitmap)
-                End Using
+                Dim myBitmap As Bitmap = LoadBitmapCopy(readerImage.BaseStream)
                 newImage = CType(myBitmap, Image)
 
                 PicOperator.Image = newImage

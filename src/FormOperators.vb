@@ -62,10 +62,7 @@ Public Class FormOperators
             fulName = directory & "\" & idOperator & ".png"
             If directory <> String.Empty AndAlso My.Computer.FileSystem.FileExists(fulName) Then
                 Dim reader As IO.StreamReader = New IO.StreamReader(fulName)
-                Dim bitmapImage As Bitmap
-                Using streamBitmap As New Bitmap(reader.BaseStream)
-                    bitmapImage = New Bitmap(streamBitmap)
-                End Using
+                Dim bitmapImage As Bitmap = LoadBitmapCopy(reader.BaseStream)
                 bitmapImage.Tag = IMAGE_CUSTOM
                 DataGridTable.Item(ColumnImage.Index, e.RowIndex + i).Value = bitmapImage
                 reader.Close()

@@ -850,9 +850,7 @@ Partial Public Class FormSettings
         Try
             ' A failure to read or decode the image is logged and the previous logo is kept.
             Using stream = New StreamReader(OpenFileImage.FileName)
-                Using img As New Bitmap(stream.BaseStream)
-                    logo = New Bitmap(img)
-                End Using
+                logo = LoadBitmapCopy(stream.BaseStream)
                 stream.Close()
             End Using
         Catch ex As Exception

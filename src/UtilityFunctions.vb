@@ -39,6 +39,16 @@ Module UtilityFunctions
     End Get
   End Property
 
+  ''' <summary>
+  ''' The picture read from the stream, copied so that it no longer needs the stream: a Bitmap made
+  ''' from a stream reads it for as long as it lives, so the stream may be closed only after this.
+  ''' </summary>
+  Public Function LoadBitmapCopy(ByVal source As IO.Stream) As Bitmap
+    Using streamBitmap As New Bitmap(source)
+      Return New Bitmap(streamBitmap)
+    End Using
+  End Function
+
   'Rende il testo utilizzabile come valore letterale in un'espressione LIKE del filtro
   Public Function EscapeLikeValue(ByVal value As String) As String
     ' A quote is doubled to close no string literal, and [ ] * % are bracketed so the filter
