@@ -399,7 +399,6 @@ Partial Class FormOperators
         '
         resources.ApplyResources(Me.BtnOk, "BtnOk")
         Me.BtnOk.BackgroundImage = My.Resources.Resources.SaveBlack
-        Me.BtnOk.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.BtnOk.FlatAppearance.BorderColor = System.Drawing.Color.WhiteSmoke
         Me.BtnOk.FlatAppearance.BorderSize = 0
         Me.BtnOk.FlatAppearance.CheckedBackColor = System.Drawing.Color.White

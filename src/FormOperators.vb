@@ -179,6 +179,8 @@ Public Class FormOperators
                 directory = UtilityFunctions.ApplicationDirectory(5)
                 If directory <> String.Empty Then
                     Dim imageOperator As Image = DataGridTable.Item(ColumnImage.Index, i).Value
+                    ' Mono's grid keeps a blank row for each operator added, with no picture.
+                    If imageOperator Is Nothing Then Continue For
                     Dim fullPath As String = directory & "\" & DataGridTable.Item(ColumnID.Index, i).Value.ToString & ".png"
                     If imageOperator.Tag.ToString = IMAGE_NEW Then
                         imageOperator.Tag = IMAGE_CUSTOM
@@ -278,7 +280,8 @@ Public Class FormOperators
             CurrentBindingSource.EndEdit()
             CurrentTableAdapter.Update(DataSetMain.Operators)
         Catch ex As Exception
-            ShowMessage(ex.Message, True, 5)
+            ShowMessage(ex.Message, True, 5000)
+            Throw
         End Try
     End Sub
 
