@@ -225,7 +225,7 @@ Public Class FormPageSettings
         ' Left plus right may not exceed the page width, which is the stored height in landscape.
         ' Setting Value below re-enters this handler before pageMargins.Left is assigned.
         If convertedLeftMargin + convertedRightMargin > pageWidth Then      ' Margin cannot be wider than the page
-            convertedLeftMargin = pageWidth - convertedRightMargin
+            convertedLeftMargin = Math.Max(0, pageWidth - convertedRightMargin)
             NumMarginLeft.Value = CInt(Math.Round(convertedLeftMargin / 3.937, 0))
         End If
         pageMargins.Left = convertedLeftMargin
@@ -242,7 +242,7 @@ Public Class FormPageSettings
         End If
 
         If convertedLeftMargin + convertedRightMargin > pageWidth Then      ' Margin cannot be wider than the page
-            convertedRightMargin = pageWidth - convertedLeftMargin
+            convertedRightMargin = Math.Max(0, pageWidth - convertedLeftMargin)
             NumMarginRight.Value = CInt(Math.Round(convertedRightMargin / 3.937, 0))
         End If
         pageMargins.Right = convertedRightMargin
@@ -260,7 +260,7 @@ Public Class FormPageSettings
         End If
 
         If convertedTopMargin + convertedBottomMargin > pageHeight Then      ' Margin cannot be higher than the page
-            convertedTopMargin = pageHeight - convertedBottomMargin
+            convertedTopMargin = Math.Max(0, pageHeight - convertedBottomMargin)
             NumMarginTop.Value = CInt(Math.Round(convertedTopMargin / 3.937, 0))
         End If
 
@@ -279,7 +279,7 @@ Public Class FormPageSettings
         End If
 
         If convertedTopMargin + convertedBottomMargin > pageHeight Then      ' Margin cannot be higher than the page
-            convertedBottomMargin = pageHeight - convertedTopMargin
+            convertedBottomMargin = Math.Max(0, pageHeight - convertedTopMargin)
             NumMarginBottom.Value = CInt(Math.Round(convertedBottomMargin / 3.937, 0))
         End If
 
