@@ -210,8 +210,8 @@ Partial Public Class FormMain
     Private Sub EvaluateBarcode(ByVal buffer As String)
         Dim bsTemp As New BindingSource(DataSetMain, DataSetMain.Products.TableName)
         Dim taTemp As New DataSetMainTableAdapters.ProductsTableAdapter
-        ' Single quotes are doubled so a code containing one does not break the filter expression.
-        bsTemp.Filter = "Code LIKE '" & buffer.Replace("'", "''") & "'"
+        ' The code is escaped so a quote or a LIKE wildcard in it is matched literally.
+        bsTemp.Filter = "Code LIKE '" & EscapeLikeValue(buffer) & "'"
         ' The whole Products table is reloaded on every scan, and the filter set above applies to
         ' the loaded rows.
         taTemp.Fill(DataSetMain.Products)
