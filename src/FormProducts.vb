@@ -220,7 +220,7 @@ Public Class FormProducts
             End If
 
             ' Carica la tabella a monitor
-            CurrentBindingSource.Filter = AgencyFilter
+            SetFilter(TxbSearch.Text)
             CurrentTableAdapter.Fill(DataSetMain.Products)
             ' Categories are loaded into the separate DataSetForCategories so they do not replace
             ' the product rows. AddRecord and ModifyRecord read its Category column to build the
@@ -623,7 +623,7 @@ Public Class FormProducts
                 Dim aByteStream() As Byte = CType(aValue, Byte())
                 Dim aByteMemory As New MemoryStream(aByteStream)
                 Try
-                    Dim aImage As System.Drawing.Image = New System.Drawing.Bitmap(aByteMemory)
+                    Dim aImage As System.Drawing.Image = LoadBitmapCopy(aByteMemory)
                     aForm.ImageProduct = aImage
                 Catch ex As Exception
                     ' Nessuna immagine

@@ -352,7 +352,7 @@ Public Class FormTransaction
                     GC.WaitForPendingFinalizers() 'INSIDE!
                     Dim imageData As Byte() = DirectCast(p.Item("Image"), Byte())
                     Dim ms As New System.IO.MemoryStream(imageData)
-                    PnlProductImage.BackgroundImage = New System.Drawing.Bitmap(ms)
+                    PnlProductImage.BackgroundImage = LoadBitmapCopy(ms)
                     PnlProductImage.Visible = True
                     ms.Dispose()
                 Catch
