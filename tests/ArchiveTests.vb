@@ -140,9 +140,11 @@ Public Class ArchiveTests
             Assert.Single(Stored(Of DataSetMain.ProductsDataTable)(AddressOf adapter.Fill, "Code", "T11-P2"))
             CloseWindow(win.BtnClose)
 
-            ' Reopened: the search by category lists the finished product only (the window shows
-            ' the unload storage), and its dialog offers the category for completion.
+            ' Reopened: the window lists the unload storage only, so does the search by category,
+            ' and the finished product's dialog offers the category for completion.
             win = FromDock(Of FormProducts)(Function(m) m.PnlButton2)
+            Dim opened As String() = Listed(win.CurrentBindingSource, "Name")
+            Assert.True(opened.Contains("Vite T11") AndAlso Not opened.Contains("Filo T11"))
             Ui.Run(Sub() win.TxbSearch.Text = "catt1")
             Assert.Equal({"Vite T11"}, Listed(win.CurrentBindingSource, "Name"))
             Dim loaded As Object() = Nothing

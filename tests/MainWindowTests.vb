@@ -294,6 +294,31 @@ Public Class MainWindowTests
         stored = Operators(ws)
         Assert.Equal({"Carla M|True|p1"}, stored.Select(Function(r) r("Alias").ToString() & "|" & r("Admin").ToString() & "|" & r("Password").ToString()))
         Assert.False(IO.File.Exists(file))
+
+        ' Last, with an administrator at the station (Carla now is one): a save that fails (Carla already
+        ' deleted at another station) keeps the window open with its message.
+        Ui.Run(Sub() main.SetOperator("Admin", Nothing, String.Empty, True))
+        cleanup.Add(Sub() Ui.Run(Sub() main.DeselectOperator()))
+        Dim closedOk As Boolean, failShown As Boolean
+        Answer(Of FormLogin)(Sub(f)
+                                 f.BtnModify.PerformClick()
+                                 f.BtnCancel.PerformClick()
+                             End Sub)
+        Answer(Of FormOperators)(Sub(f)
+                                     Operators(ws, remove:=True)
+                                     Answer(Of FormOperator)(Sub(d)
+                                                                 d.TxbAlias.Text = "Carla N"
+                                                                 d.BtnOk.PerformClick()
+                                                             End Sub)
+                                     f.BtnModify.PerformClick()
+                                     f.BtnOk.PerformClick()
+                                     closedOk = f.DialogResult = DialogResult.OK
+                                     failShown = f.LblMessage.Visible AndAlso f.LblMessage.Text <> String.Empty
+                                     f.BtnCancel.PerformClick()
+                                 End Sub)
+        Press(main.BtnOperator)
+        Assert.False(closedOk)
+        Assert.True(failShown)
     End Sub
 
     <Fact>
@@ -517,6 +542,12 @@ Public Class MainWindowTests
         Assert.Equal("Pezzo speciale", main.LblProduct.Text)
         Press(main.BtnProduct)
         Assert.True(main.ProductNotSelected)
+
+        ' The barcode reader's code (a Code 39 "%" in it) selects the product of that code, as its port's data does.
+        AddRow(Of DataSetMain.ProductsDataTable)(AddressOf a.Fill, AddressOf a.Update, "Code", "MW%P3", "Name", "Dado MW", "Agency", main.Agency)
+        Ui.Run(Sub() GetType(FormMain).GetMethod("EvaluateBarcode", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {"MW%P3"}))
+        Assert.Equal("MW%P3" & vbNewLine & "Dado MW", main.LblProduct.Text)
+        Press(main.BtnProduct)
     End Sub
 
     <Fact>

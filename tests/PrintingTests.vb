@@ -259,11 +259,30 @@ Public Class PrintingTests
     Public Sub WeighingsReportPrintsWithThePageSettingsToThePdfQueue()
         Dim main As FormMain = OpenMain()
         Dim landscape As Boolean = Settings.PrinterLandscape, sizeIndex As Integer = Settings.PrinterSizeIndex
-        ' As the page settings dialog leaves them on OK: saved, so that a load of the shared file keeps them.
-        Settings.PrinterLandscape = True
-        Settings.PrinterSizeIndex = 2 ' A4
-        Settings.Save()
+        Dim margins As String() = Settings.PrinterMargins.Cast(Of String).ToArray()
         Try
+            ' Set in the page settings dialog that the settings' layout button opens: a wide right margin on
+            ' A2, then A4 turned, where a left margin typed leaves none (not less than none), then 10 mm each.
+            Dim failure As Exception = Nothing, leftLeft As Decimal = -1
+            Ui.OnShown(Of FormPageSettings)(Sub(f)
+                                                Try
+                                                    f.CmbPageSize.SelectedIndex = 0
+                                                    f.NumMarginRight.Value = 400
+                                                    f.CmbPageSize.SelectedIndex = 2
+                                                    f.RdbHorizontal.Checked = True
+                                                    f.NumMarginLeft.Value = 10
+                                                    leftLeft = f.NumMarginLeft.Value
+                                                    f.NumMarginRight.Value = 10
+                                                    f.NumMarginLeft.Value = 10
+                                                    f.BtnOk.PerformClick()
+                                                Catch ex As Exception
+                                                    failure = ex
+                                                    f.Close()
+                                                End Try
+                                            End Sub)
+            Ui.Run(Sub() Call New FormPageSettings().ShowDialog())
+            If failure IsNot Nothing Then Throw failure
+            Assert.Equal(0D, leftLeft)
             Dim before As String() = Files(PdfFolder)
             WithWeighings(main, Sub(weighings)
                                     Ui.OnShown(Of FormFields)(Sub(f) f.BtnCancel.PerformClick())
@@ -281,6 +300,8 @@ Public Class PrintingTests
         Finally
             Settings.PrinterLandscape = landscape
             Settings.PrinterSizeIndex = sizeIndex
+            Settings.PrinterMargins.Clear()
+            Settings.PrinterMargins.AddRange(margins)
             Settings.Save()
         End Try
     End Sub
