@@ -58,6 +58,8 @@ case "${1:-}" in
 import sys, xml.etree.ElementTree as E
 a = E.parse(sys.argv[1]).getroot().find("assembly")
 passed, failed = int(a.get("passed")), int(a.get("failed")) + int(a.get("errors", 0))
+for t in a.iter("test"):
+    if t.get("result") == "Fail": print("failed:", t.get("name"), (t.findtext("failure/message") or "")[:300])
 print(f"tests: {passed} passed, {failed} failed")
 sys.exit(1 if failed or not passed else 0)
 PY
